@@ -1,0 +1,123 @@
+Public Class FrmMuovi
+
+
+    Private Sub FrmMuovi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        FrmPrincipale.PictureBoxMOVE.BorderStyle = BorderStyle.None
+        FrmPrincipale.PictureBoxSU.BorderStyle = BorderStyle.None
+        FrmPrincipale.PictureBoxGIU.BorderStyle = BorderStyle.None
+        ' An Integer compares equal to Nothing only when it is 0. So the ranges are set only for a
+        ' non-empty list. Otherwise the controls keep the NumericUpDown defaults.
+        Dim ncount As Integer = FrmPrincipale.ListBoxFiles.Items.Count
+        If ncount <> Nothing Then
+            NUDPOS.Minimum = 1
+            NUDPOS.Maximum = ncount
+            NumericUpDown1.Minimum = 1
+            NumericUpDown1.Maximum = ncount
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Applies the chosen option to the selected item of the main list. The button's DialogResult
+    ''' is OK, so the dialog closes after this runs.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim TmpStr As String
+        Dim nIndex As Integer
+
+
+        ' Every option works on the selected item, so with no selection nothing changes.
+        If FrmPrincipale.ListBoxFiles.SelectedIndex = -1 Then Exit Sub
+
+        If RBatthetop.Checked = True Then
+
+            ' Setting TopIndex only scrolls the list so the selected row is the first one visible.
+            ' The order of items is unchanged.
+            If Not FrmPrincipale.ListBoxFiles.TopIndex = FrmPrincipale.ListBoxFiles.SelectedIndex Then
+                FrmPrincipale.ListBoxFiles.TopIndex = FrmPrincipale.ListBoxFiles.SelectedIndex
+            End If
+        ElseIf RBatthebottom.Checked = True Then
+
+            ' The text is read before RemoveAt, since the selected index no longer points to it
+            ' afterwards.
+            TmpStr = FrmPrincipale.ListBoxFiles.Items(FrmPrincipale.ListBoxFiles.SelectedIndex)
+            FrmPrincipale.ListBoxFiles.Items.RemoveAt(FrmPrincipale.ListBoxFiles.SelectedIndex)
+            FrmPrincipale.ListBoxFiles.Items.Add(TmpStr)
+        ElseIf RBnumber.Checked = True Then
+
+            TmpStr = FrmPrincipale.ListBoxFiles.Items(FrmPrincipale.ListBoxFiles.SelectedIndex)
+
+            nIndex = FrmPrincipale.ListBoxFiles.SelectedIndex
+            If nIndex = -1 Or nIndex > FrmPrincipale.ListBoxFiles.Items.Count - 1 Then Exit Sub
+            Dim nNewIndex As Integer = CInt(Val(NumericUpDown1.Value))
+            ' The copy is inserted before the old entry is removed. If it lands at or before the
+            ' old entry, the old entry shifts down one place. For example, an item at 2 inserted
+            ' at 0 is then removed from 3.
+            FrmPrincipale.ListBoxFiles.Items.Insert(nNewIndex, TmpStr)
+            If nNewIndex <= nIndex Then nIndex += 1
+            FrmPrincipale.ListBoxFiles.Items.RemoveAt(nIndex)
+
+
+        End If
+
+    End Sub
+
+
+    Private Sub PanelPosition_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PanelPosition.Click
+        PanelPosition.BackColor = Color.Chocolate
+    End Sub
+
+    Private Sub PanelPosition_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PanelPosition.DoubleClick
+        PanelPosition.BackColor = Color.Red
+    End Sub
+
+    Private Sub RBatthetop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBatthetop.CheckedChanged
+        PanelPosition.BackColor = Color.Red
+    End Sub
+
+    Private Sub RBatthebottom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBatthebottom.CheckedChanged
+        PanelPosition.BackColor = Color.Red
+    End Sub
+
+    Private Sub RBnumber_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBnumber.CheckedChanged
+        PanelPosition.BackColor = Color.Red
+    End Sub
+
+    Private Sub CheckBoxPOS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxPOS.CheckedChanged
+        ' While checked, the left panel is disabled, so only the TOP and BOTTOM buttons act.
+        If CheckBoxPOS.Checked = True Then
+            PanelPosition.BackColor = SystemColors.Control
+            PanelPosition.Enabled = False
+        Else
+            CheckBoxPOS.Checked = False
+            PanelPosition.BackColor = Color.Red
+            PanelPosition.Enabled = True
+        End If
+    End Sub
+
+    Private Sub ButtonTOP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTOP.Click
+
+
+        If FrmPrincipale.ListBoxFiles.SelectedIndex = -1 Then Exit Sub
+
+        If FrmPrincipale.ListBoxFiles.TopIndex <> FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value)) Then
+            FrmPrincipale.ListBoxFiles.TopIndex = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value))
+        End If
+
+    End Sub
+
+    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
+        PanelPosition.BackColor = Color.Red
+    End Sub
+
+    ''' <summary>
+    ''' Uses the NUDPOS value directly as the list index, whatever is selected.
+    ''' </summary>
+    Private Sub ButtonBottom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBottom.Click
+        Dim TmpStr As String
+        TmpStr = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value))
+        FrmPrincipale.ListBoxFiles.Items.RemoveAt(Val(NUDPOS.Value))
+        FrmPrincipale.ListBoxFiles.Items.Add(TmpStr)
+    End Sub
+
+
+End Class

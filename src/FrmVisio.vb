@@ -1,0 +1,139 @@
+Imports System.IO
+Imports System.Drawing.Printing
+Public Class FrmVisio
+    Private Sub PictureBoxgrandezza_SizeChanged(sender As Object, e As EventArgs) Handles PictureBoxGrandezza.SizeChanged
+        ' The form follows the picture box, which AutoSize fits to the image; the extra 100 in
+        ' height leaves room for the 39-pixel toolstrip and the title bar.
+        Me.Width = PictureBoxGrandezza.Width + 50
+        Dim h As Integer = PictureBoxGrandezza.Height + 100
+        If h < 100 Then
+            h = 130
+        End If
+        Me.Height = h
+        Me.BackColor = Color.Tan
+    End Sub
+    Private Sub PictureBoxGrandezza_Click(sender As Object, e As EventArgs) Handles PictureBoxGrandezza.Click
+        If PictureBoxGrandezza.BorderStyle = BorderStyle.None Then
+            PictureBoxGrandezza.BorderStyle = BorderStyle.Fixed3D
+            Me.BackColor = Color.Red
+        Else
+            PictureBoxGrandezza.BorderStyle = BorderStyle.None
+            Me.BackColor = Color.Tan
+        End If
+
+    End Sub
+    Private Sub TSBdimensioni_Click(sender As Object, e As EventArgs) Handles TSBdimensioni.Click
+        ' Sets tipo before ShowDialog so the dialog knows this form opened it.
+        FrmDimensione.tipo = "visio"
+        FrmDimensione.ButtonfORWARD.Text = " &OK "
+        FrmDimensione.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles TSBsalva.Click
+        Try
+            ' A SelectedIndex of -1 throws here and ends in the catch message below.
+            Dim file As String = FrmPrincipale.ListBoxFiles.Items(FrmPrincipale.ListBoxFiles.SelectedIndex)
+            If file = "" Then
+                MsgBox("No files have been selected. [36]")
+                Exit Sub
+            End If
+            Dim ext As String = Trim(FrmPrincipale.estrai_estensione(file)).ToLower
+
+
+            MsgBox(ext)
+
+
+            ' Only this branch tests ext; the bmp, gif and png branches test
+            ' FrmPrincipale.ESTdaDentro, so the format written for them depends on that field.
+            If ext = ".jpg" Or ext = ".jpeg" Then
+                ' Writes the edited image over the file path selected in the main list.
+                PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Jpeg)
+
+            End If
+            If FrmPrincipale.ESTdaDentro = ".bmp" Then
+
+                PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Bmp)
+            End If
+            If FrmPrincipale.ESTdaDentro = ".gif" Then
+                PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Gif)
+            End If
+
+            If FrmPrincipale.ESTdaDentro = ".png" Then
+                PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Png)
+            End If
+
+        Catch ex As Exception
+            MsgBox("The file extension was not understood. [56]  " & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub FrmVisio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub TSBsaveas_Click(sender As Object, e As EventArgs) Handles TSBsaveas.Click
+        Try
+            Dim file As String = FrmPrincipale.ListBoxFiles.Items(FrmPrincipale.ListBoxFiles.SelectedIndex)
+            Dim estensione As String
+            Dim File_finale As String
+            SaveFileDialog1.Filter = "Immagine-Image(*.jpg)|*.jpg|Immagine-Image(*.jpeg)|*.jpeg|immagine-Image(*.bmp)|*.bmp|Immagine-Image(*.gif)|*.gif|Immagine-Image(*.png)|*.png|All Files(*.*)|*.*"
+            If SaveFileDialog1.ShowDialog = DialogResult.Cancel Then Exit Sub
+            File_finale = SaveFileDialog1.FileName
+            estensione = FrmPrincipale.estrai_estensione(File_finale)
+            Me.Text = "Save File Whith name : " & SaveFileDialog1.FileName
+            ' Argument order is the new path, then the source path, then the extension.
+            FrmPrincipale.Salva_Immagine(File_finale, file, estensione)
+
+        Catch ex As Exception
+            MsgBox("File saving error.[36]")
+        End Try
+    End Sub
+
+    Private Sub TSBgirasinistra_Click(sender As Object, e As EventArgs) Handles TSBgirasinistra.Click
+        ' RotateFlip changes the bitmap in place, so a later Save, Save As or print uses the
+        ' turned image, and Refresh repaints it.
+        PictureBoxGrandezza.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
+        PictureBoxGrandezza.Refresh()
+    End Sub
+
+    Private Sub TSBgiradestra_Click(sender As Object, e As EventArgs) Handles TSBgiradestra.Click
+        PictureBoxGrandezza.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
+        PictureBoxGrandezza.Refresh()
+    End Sub
+
+    Private Sub TSBflipexact_Click(sender As Object, e As EventArgs) Handles TSBflipexact.Click
+        ' Rotate180FlipX gives the same result as RotateNoneFlipY, an upside-down flip.
+        PictureBoxGrandezza.Image.RotateFlip(RotateFlipType.Rotate180FlipX)
+        PictureBoxGrandezza.Refresh()
+    End Sub
+
+    Private Sub Rotateflipcontrario_Click(sender As Object, e As EventArgs) Handles Rotateflipcontrario.Click
+        ' Mirrors the image left to right.
+        PictureBoxGrandezza.Image.RotateFlip(RotateFlipType.RotateNoneFlipX)
+        PictureBoxGrandezza.Refresh()
+    End Sub
+
+    Private Sub TSBPrint_Click(sender As Object, e As EventArgs) Handles TSBPrint.Click
+        StampaImmaginePicture()
+    End Sub
+    Private Sub StampaImmaginePicture()
+
+        Dim prtdoc As New PrintDocument
+        AddHandler prtdoc.PrintPage, AddressOf pd_PrintPagePicture
+        Dim pd As New PrintPreviewDialog
+        pd.Document = prtdoc
+        pd.WindowState = FormWindowState.Maximized
+        pd.ShowDialog()
+
+    End Sub
+    Private Sub pd_PrintPagePicture(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
+        Try
+            ev.Graphics.DrawImage(PictureBoxGrandezza.Image, PictureBoxGrandezza.Image.Width, PictureBoxGrandezza.Image.Height)
+            ' Always prints a single page.
+            ev.HasMorePages = False
+        Catch ex As Exception
+            MsgBox("Error in printing.[33]")
+        End Try
+    End Sub
+
+End Class

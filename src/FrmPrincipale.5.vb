@@ -108,9 +108,9 @@ Partial Public Class FrmPrincipale
                     altezza = Int(FrmVisio.PictureBoxGrandezza.Image.Height)
                     larghezza = Int(FrmVisio.PictureBoxGrandezza.Image.Width)
                 End If
-                ' Height is passed before width. The resized image replaces the preview image, and
+                ' Width is passed before height. The resized image replaces the preview image, and
                 ' that image is what gets saved.
-                FrmVisio.PictureBoxGrandezza.Image = ZallaTia_IMMAGINE_RIDIMENSIONA(FrmVisio.PictureBoxGrandezza.Image, altezza, larghezza, True)
+                FrmVisio.PictureBoxGrandezza.Image = IngAC_IMMAGINE_RIDIMENSIONA(FrmVisio.PictureBoxGrandezza.Image, larghezza, altezza, True)
 
                 Try
 50:                 If Trim(provestensione) <> "tutti" Then

@@ -120,7 +120,9 @@ Public Class FrmStampaLista
 
 
             ' Prints with the document's default printer settings, without showing a printer
-            ' dialog.
+            ' dialog. A preview leaves its own controller on the document, so the standard one is
+            ' set back first.
+            pd.PrintController = New StandardPrintController
             pd.Print()
 
 

@@ -1,0 +1,181 @@
+Imports ChangeName.My
+
+''' <summary>
+''' Drives the program's own forms on the test thread: modal windows are answered from a timer,
+''' in the order the test queued the answers; any other modal window is closed and fails the test.
+''' </summary>
+Module Ui
+    Private ReadOnly Answers As New Queue(Of Action(Of Form))
+    Private ReadOnly Faults As New List(Of String)
+    Private WithEvents Watch As Timer
+    Private LastAnswered As Form
+    Private TopSince As Date
+
+    ''' <summary>The program's default form instances.</summary>
+    ReadOnly Property Forms As MyProject.MyForms
+        Get
+            Return MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Queues an answer for each of the next modal windows.</summary>
+    Sub Answer(ParamArray acts As Action(Of Form)())
+        For Each a In acts
+            Answers.Enqueue(a)
+        Next
+    End Sub
+
+    Private Sub Watch_Tick(sender As Object, e As EventArgs) Handles Watch.Tick
+        Dim top = TopModal()
+        If top Is Nothing Then TopSince = Date.Now : Return
+        If Answers.Count > 0 AndAlso top IsNot LastAnswered Then
+            Dim act = Answers.Dequeue()
+            LastAnswered = top
+            ' A dialog shown again is a new window to answer.
+            AddHandler top.VisibleChanged, AddressOf Hidden
+            TopSince = Date.Now
+            ' Run from the window's own queue, so that the timer goes on while the answer opens
+            ' a further window.
+            top.BeginInvoke(New MethodInvoker(Sub()
+                                                  Try
+                                                      act(top)
+                                                  Catch ex As Exception
+                                                      Faults.Add(top.Text & ": " & ex.ToString)
+                                                      top.Close()
+                                                  End Try
+                                              End Sub))
+        ElseIf top IsNot LastAnswered AndAlso (Date.Now - TopSince).TotalSeconds > 4 Then
+            Faults.Add("unanswered window: " & top.Text & " " & MessageText(top))
+            top.Close()
+        End If
+    End Sub
+
+    Private Sub Hidden(sender As Object, e As EventArgs)
+        RemoveHandler CType(sender, Form).VisibleChanged, AddressOf Hidden
+        If sender Is LastAnswered Then LastAnswered = Nothing
+    End Sub
+
+    Function TopModal() As Form
+        Dim open = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso Not TypeOf f Is ChangeName.FrmPrincipale).ToList
+        Return open.LastOrDefault
+    End Function
+
+    ''' <summary>A fresh main window, opened as the program opens it (the splash is closed at once).</summary>
+    Function Main() As ChangeName.FrmPrincipale
+        Reset()
+        Answer(AddressOf Close)
+        Forms.FrmPrincipale.Show()
+        Return Forms.FrmPrincipale
+    End Function
+
+    ''' <summary>Closes every window and drops the default instances, so the next use makes new ones.</summary>
+    Sub Reset()
+        If Watch Is Nothing Then
+            Watch = New Timer With {.Interval = 100}
+            Watch.Start()
+        End If
+        For Each f In Application.OpenForms.Cast(Of Form).ToList
+            f.Dispose()
+        Next
+        For Each p In GetType(MyProject.MyForms).GetProperties()
+            p.SetValue(Forms, Nothing)
+        Next
+        Answers.Clear()
+        Faults.Clear()
+    End Sub
+
+    ''' <summary>Lets the windows run until the condition holds, for at most the seconds given.</summary>
+    Function Until(condition As Func(Of Boolean), Optional seconds As Integer = 10) As Boolean
+        Dim limit = Date.Now.AddSeconds(seconds)
+        While Not condition() AndAlso Date.Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return condition()
+    End Function
+
+    ''' <summary>Fails the test on a window that no answer expected, or on an answer not used.</summary>
+    Sub Done()
+        Application.DoEvents()
+        Dim left = Answers.Count
+        Answers.Clear()
+        Assert.That(Faults, [Is].Empty)
+        Assert.That(left, [Is].EqualTo(0), "answers not used")
+    End Sub
+
+    Function Find(Of T As Control)(parent As Control, text As String) As T
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T AndAlso c.Text.Replace("&", "") = text Then Return CType(c, T)
+            Dim inner = Find(Of T)(c, text)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    Sub Click(f As Form, text As String)
+        Find(Of Button)(f, text).PerformClick()
+    End Sub
+
+    Sub Close(f As Form)
+        f.Close()
+    End Sub
+
+    Function MessageText(f As Form) As String
+        Dim fi = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Return If(fi Is Nothing, "", CStr(fi.GetValue(f)))
+    End Function
+
+    ''' <summary>Answers a message box that must hold the text, with the button.</summary>
+    Function Message(text As String, button As String) As Action(Of Form)
+        Return Sub(f)
+                   StringAssert.Contains(text, MessageText(f))
+                   Click(f, button)
+               End Sub
+    End Function
+
+    ''' <summary>Answers a file dialog by typing the names and pressing its button.</summary>
+    Function PickFiles(ParamArray paths As String()) As Action(Of Form)
+        Return Sub(f)
+                   Dim name = f.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType Is GetType(ComboBox)).Last
+                   name.Text = If(paths.Length = 1, paths(0), String.Join(" ", paths.Select(Function(p) """" & p & """")))
+                   Click(f, If(Find(Of Button)(f, "Open") Is Nothing, "Save", "Open"))
+               End Sub
+    End Function
+
+    ''' <summary>The names that a file dialog lists.</summary>
+    Function Listed(f As Form) As String()
+        Dim view = f.Controls.OfType(Of ListView).First
+        Return view.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
+    End Function
+
+    ''' <summary>A new folder of images, each w x h pixels, named as given (sub/ makes a subfolder).</summary>
+    Function Images(ParamArray names As String()) As String
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath, "cn" & Guid.NewGuid.ToString("N").Substring(0, 8))
+        For Each n In names
+            Dim path = IO.Path.Combine(dir, n)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
+            Using b As New Bitmap(80, 60)
+                b.SetPixel(0, 0, Color.Red)
+                b.Save(path, Format(path))
+            End Using
+        Next
+        Return dir
+    End Function
+
+    Function Format(path As String) As Imaging.ImageFormat
+        Select Case IO.Path.GetExtension(path).ToLower
+            Case ".jpg", ".jpeg" : Return Imaging.ImageFormat.Jpeg
+            Case ".png" : Return Imaging.ImageFormat.Png
+            Case ".gif" : Return Imaging.ImageFormat.Gif
+            Case Else : Return Imaging.ImageFormat.Bmp
+        End Select
+    End Function
+
+    ''' <summary>The format a file really holds, and its size.</summary>
+    Function Kind(path As String) As String
+        Using img = Image.FromFile(path)
+            Dim f = {Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Png, Imaging.ImageFormat.Gif, Imaging.ImageFormat.Bmp}.First(Function(x) x.Guid = img.RawFormat.Guid)
+            Return f.ToString & " " & img.Width & "x" & img.Height
+        End Using
+    End Function
+End Module

@@ -1,6 +1,7 @@
 Public Class FrmDimensione
     ''' <summary>
-    ''' Must be set to "wizard" or "visio" before the form is shown, because Load branches on it.
+    ''' Must be set to "wizard", "free" or "visio" before the form is shown, because Load branches
+    ''' on it.
     ''' </summary>
     Public tipo As String
     Private Altezza_ As Decimal
@@ -28,6 +29,11 @@ Public Class FrmDimensione
                 TextBoxAltezza.Text = Str(PictureBoxIMM.Image.Height)
                 TextBoxLarghezza.Text = Str(PictureBoxIMM.Image.Width)
             End If
+        ElseIf tipo = "free" Then
+            ' A free size is typed in pixels in HEIGHT and WITH.
+            RBcustom.Visible = True
+            Panel2.Visible = True
+            RBcustom.Checked = True
         ElseIf tipo = "visio" Then
             PictureBoxIMM.Image = Image.FromFile(FrmPrincipale.FileNameVisio)
             TextBoxAltezza.Text = Str(PictureBoxIMM.Image.Height)
@@ -80,6 +86,13 @@ Public Class FrmDimensione
     Private Sub ButtonfORWARD_Click(sender As Object, e As EventArgs) Handles ButtonfORWARD.Click
         If tipo = "wizard" Then
             Close()
+        End If
+
+        If tipo = "free" Then
+            ' Salva_Immagine reads these three fields for a free size.
+            FrmPrincipale.altezza_immagine = Val(Trim(TextBoxAltezza.Text))
+            FrmPrincipale.larghezza_immagine = Val(Trim(TextBoxLarghezza.Text))
+            FrmPrincipale.valore = CheckBoxASPratio.Checked
         End If
 
         If tipo = "visio" Then
@@ -188,10 +201,12 @@ Public Class FrmDimensione
 
     Private Sub Controlla_AL(Optional Altezza As Decimal = 0, Optional Larghezza As Decimal = 0)
         If Not Altezza = 0 Then
-            If CheckBoxASPratio.Checked Then
+            ' With no image loaded, as for a free size, there are no proportions to follow.
+            If CheckBoxASPratio.Checked And PictureBoxIMM.Image IsNot Nothing Then
                 Dim Perc As Decimal, Risulta As Decimal
                 If Not Altezza_ = 0 Then     'Altezze
-                    Perc = (Larghezza * 100) / Altezza
+                    ' Perc is the loaded image's height as a percentage of its width.
+                    Perc = (PictureBoxIMM.Image.Height * 100) / PictureBoxIMM.Image.Width
                     Risulta = (Altezza / Perc) * 100
                     ' Setting this text fires TextBoxLarghezza_TextChanged, which calls back with
                     ' Altezza at 0. That call returns without doing anything, so no loop occurs.

@@ -193,9 +193,10 @@ Partial Public Class FrmPrincipale
             Simbolo = Mid(NomeDir, i, 1)
             If Simbolo = "." Then
                 ' The scan runs from the left, so the first dot anywhere in the string decides,
-                ' directories included, and the result has no leading dot. For example, "a.jpg"
-                ' gives "jpg" and "a.b.png" gives "b.png". It returns "" when there is no dot.
-                valore = NomeDir.Substring(i, Lunghezza - i)
+                ' directories included, and the result keeps its leading dot. For example, "a.jpg"
+                ' gives ".jpg" and "a.b.png" gives ".b.png". It returns "" when there is no dot.
+                ' Mid counts from 1 and Substring from 0, so the dot is at i - 1.
+                valore = NomeDir.Substring(i - 1, Lunghezza - i + 1)
                 Return valore
             End If
         Next
@@ -479,14 +480,9 @@ Partial Public Class FrmPrincipale
                 ' Numero is lowered once here and raised again before each name, so the first file
                 ' gets the original value. With Numero at 5, three files become 5, 6 and 7.
                 Numero = Numero - 1
-                ' Items are read at ContatoreGenerale, not at i, so the number typed in
-                ' TextBoxNumeroDefault also sets the first list index read. Val gives 0 for empty
-                ' or non-numeric text.
-                Dim ContatoreGenerale As Integer = Val(Trim(TextBoxNumeroDefault.Text)) - 1
                 For i = 0 To ListBoxFiles.Items.Count - 1
-                    ContatoreGenerale = ContatoreGenerale + 1
-                    Estensione = estrai_estensione(ListBoxFiles.Items(ContatoreGenerale)).ToLower
-                    If Estensione = "jpeg" Then Estensione = ".Jpg"
+                    Estensione = estrai_estensione(ListBoxFiles.Items(i)).ToLower
+                    If Estensione = ".jpeg" Then Estensione = ".Jpg"
 
                     If InizioNome = "" Or Numero < -1 Then
                         MsgBox("The beginning, or the number of the name, is null or empty. [2]")
@@ -508,7 +504,7 @@ Partial Public Class FrmPrincipale
                     End If
                     If Trim(NAmeFileIMG) = "" Then Exit Sub
 
-                    Salva_Immagine(OutputDirectory + "/" + NAmeFileIMG, ListBoxFiles.Items(ContatoreGenerale), Estensione)
+                    Salva_Immagine(OutputDirectory + "/" + NAmeFileIMG, ListBoxFiles.Items(i), Estensione)
 
                 Next
                 ' Custom naming ends the routine here, so the radio-button naming below runs only
@@ -529,7 +525,7 @@ Partial Public Class FrmPrincipale
                 For I = 0 To ListBoxFiles.Items.Count - 1
                     lunghezza = Len(ListBoxFiles.Items(I))
                     Estensione = Trim(estrai_estensione(ListBoxFiles.Items(I).ToLower))
-                    If Estensione = "jpeg" Then Estensione = ".Jpg"
+                    If Estensione = ".jpeg" Then Estensione = ".Jpg"
                     ' With TextBoxNumeroDefault at 10, the files are numbered 10, 11, 12 in list
                     ' order.
                     ContatoreGeneral = ContatoreGeneral + 1

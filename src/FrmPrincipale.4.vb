@@ -79,6 +79,7 @@ Partial Public Class FrmPrincipale
         ElseIf DimensineIMG = "free" Then
             ' Width, height and the aspect flag come from the public fields that this dialog
             ' fills; Cancel abandons this save before anything is written.
+            FrmDimensione.tipo = "free"
             If FrmDimensione.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
             End If
@@ -88,34 +89,34 @@ Partial Public Class FrmPrincipale
 
 
         ' Turns the "saveas" and "tutti" markers into a real extension taken from a file name, and
-        ' stops once the field holds anything else. The resolved value stays in the field; the
-        ' SaveAs2 handler restores the earlier value afterwards.
+        ' stops once it holds anything else. The resolved value is kept in EstensioneFinale, so the
+        ' field keeps the marker for the next file.
+        Dim EstensioneFinale As String = EstensioneGenerale
         Do
 10:
-            If EstensioneGenerale = "saveas" Then
-                EstensioneGenerale = estrai_estensione(NomenuovoDir)
-            ElseIf EstensioneGenerale = "tutti" Then
-                EstensioneGenerale = estrai_estensione(NomeVecchioDir)
+            If EstensioneFinale = "saveas" Then
+                EstensioneFinale = estrai_estensione(NomenuovoDir)
+            ElseIf EstensioneFinale = "tutti" Then
+                EstensioneFinale = estrai_estensione(NomeVecchioDir)
             Else
                 Exit Do
             End If
         Loop
 
-        ' Strips the old extension from the new name so the resolved one can be appended. With a
-        ' 4-character extension exactly 4 characters go; otherwise one more than its length goes.
-        ' Example: "c:\a\pic.png" with ".png" becomes "c:\a\pic".
+        ' Strips the old extension, dot included, from the new name so the resolved one can be
+        ' appended. Example: "c:\a\pic.png" with ".png" becomes "c:\a\pic".
         Estensioneold = Len(Estensione)
         lunghezza = Len(NomenuovoDir)
         If Estensioneold = 4 Then
             nuovonome = Mid(NomenuovoDir, 1, lunghezza - (Estensioneold))
             ' From here Estensione holds the target extension, and it alone picks the encoder
             ' below.
-            Estensione = Trim(EstensioneGenerale).ToLower
-            NomenuovoDir = (nuovonome & EstensioneGenerale).ToLower
+            Estensione = Trim(EstensioneFinale).ToLower
+            NomenuovoDir = (nuovonome & EstensioneFinale).ToLower
         Else
-            nuovonome = Mid(NomenuovoDir, 1, lunghezza - (Estensioneold + 1))
-            Estensione = Trim(EstensioneGenerale).ToLower
-            NomenuovoDir = (nuovonome & EstensioneGenerale).ToLower
+            nuovonome = Mid(NomenuovoDir, 1, lunghezza - Estensioneold)
+            Estensione = Trim(EstensioneFinale).ToLower
+            NomenuovoDir = (nuovonome & EstensioneFinale).ToLower
         End If
         Try
             If Estensione = ".jpg" Or Estensione = ".jpeg" Then
@@ -427,7 +428,7 @@ Partial Public Class FrmPrincipale
         PNGTSMI.Checked = False
         GIFTTSMI.Checked = False
         ProprieTSMI.Checked = False
-        EstensioneGenerale = "jepg"
+        EstensioneGenerale = ".jpeg"
     End Sub
 
     Private Sub PNGTSMI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PNGTSMI.Click
@@ -575,7 +576,7 @@ Partial Public Class FrmPrincipale
         ToolStripMenuItem11.Checked = True
         ToolStripMenuItem12.Checked = False
         ToolStripMenuItem13.Checked = False
-        FreeToolStripMenuItem.Checked = True
+        FreeToolStripMenuItem.Checked = False
         DimensineIMG = "100%"
     End Sub
 
@@ -602,6 +603,7 @@ Partial Public Class FrmPrincipale
         ToolStripMenuItem13.Checked = False
         DimensineIMG = "free"
         ' The size dialog opens here and again on each save while "free" is selected.
+        FrmDimensione.tipo = "free"
         FrmDimensione.ShowDialog()
     End Sub
 

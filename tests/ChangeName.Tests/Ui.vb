@@ -148,13 +148,16 @@ Module Ui
         Return view.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
     End Function
 
-    ''' <summary>A new folder of images, each w x h pixels, named as given (sub/ makes a subfolder).</summary>
+    ''' <summary>A new folder of images named as given (sub/ makes a subfolder), 80x60 pixels unless
+    ''' the name ends in a size such as "b.png@40x30".</summary>
     Function Images(ParamArray names As String()) As String
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath, "cn" & Guid.NewGuid.ToString("N").Substring(0, 8))
+        IO.Directory.CreateDirectory(dir)
         For Each n In names
-            Dim path = IO.Path.Combine(dir, n)
+            Dim size = If(n.Contains("@"), n.Split("@"c)(1).Split("x"c).Select(AddressOf Integer.Parse).ToArray, {80, 60})
+            Dim path = IO.Path.Combine(dir, n.Split("@"c)(0))
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
-            Using b As New Bitmap(80, 60)
+            Using b As New Bitmap(size(0), size(1))
                 b.SetPixel(0, 0, Color.Red)
                 b.Save(path, Format(path))
             End Using

@@ -1,0 +1,120 @@
+Imports ChangeName
+
+''' <summary>Change (button "Cange") and Save as: names, sizes and formats of the saved images.</summary>
+Public Class ChangeTests
+    Private Const Five = "a.jpg b.png c.bmp d.gif e.jpeg"
+
+    <TearDown>
+    Public Sub CheckWindows()
+        Done()
+    End Sub
+
+    ''' <summary>Lists the files through File > Open Files... and chooses a new output folder.</summary>
+    Private Function Listed(names As String, ByRef out As String) As FrmPrincipale
+        Dim f = Main(), dir = Images(names.Split(" "c))
+        Answer(PickFiles(names.Split(" "c).Select(Function(n) dir & "/" & n.Split("@"c)(0)).ToArray))
+        f.OpenFilesToolStripMenuItem.PerformClick()
+        out = Images()
+        f.FBD.SelectedPath = out
+        Answer(Sub(d) Click(d, "OK"))
+        f.OpenToolStripMenuItem.PerformClick()
+        Return f
+    End Function
+
+    Private Function Results(f As FrmPrincipale) As String()
+        Return f.ListBoxRisultati.Items.Cast(Of String).Select(Function(r) IO.Path.GetFileName(r) & " " & Kind(r)).ToArray
+    End Function
+
+    <Test>
+    Public Sub Change_SavesEveryImageAsImgAndANumberInItsOwnFormat()
+        Dim out = "", f = Listed(Five, out)
+        f.TextBoxNumeroDefault.Text = "10"
+        f.ButtonChange.PerformClick()
+        Assert.That(Results(f), [Is].EqualTo({"img10.jpg Jpeg 80x60", "img11.png Png 80x60", "img12.bmp Bmp 80x60", "img13.gif Gif 80x60", "img14.jpeg Jpeg 80x60"}))
+        Assert.That(f.ListBoxRisultati.Items(0), [Is].EqualTo(out & "/img10.jpg"))
+    End Sub
+
+    <TestCase("FIG", "", "fig7.jpg fig8.png")>
+    <TestCase("name", "photo 7", "photo7.jpg photo8.png")>
+    <TestCase("prefix", "pre 7 post", "pre7post.jpg pre8post.png")>
+    Public Sub Change_NamesTheFilesByTheChosenPattern(pattern As String, custom As String, expected As String)
+        Dim out = "", f = Listed("a.jpg b.png", out)
+        f.TextBoxNumeroDefault.Text = "7"
+        If pattern = "FIG" Then f.RBfig.Checked = True
+        If custom <> "" Then
+            Dim parts = custom.Split(" "c)
+            Answer(Sub(d)
+                       Dim c = CType(d, FrmCustom)
+                       If parts.Length = 2 Then
+                           c.TextBoxNome1.Text = parts(0) : c.TextBoxNum1.Text = parts(1)
+                       Else
+                           c.TextBoxPrefix.Text = parts(0) : c.TextBoxStartNumber.Text = parts(1) : c.TextBoxPostfix.Text = parts(2)
+                       End If
+                       Click(d, "OK")
+                   End Sub)
+            f.Button1.PerformClick()
+        End If
+        f.ButtonChange.PerformClick()
+        Assert.That(Results(f).Select(Function(r) r.Split(" "c)(0)), [Is].EqualTo(expected.Split(" "c)))
+    End Sub
+
+    <TestCase("50%", "40x30 20x15")>
+    <TestCase("25%", "20x15 9x7")>
+    <TestCase("Free 40 40 ratio", "40x30 40x30")>
+    <TestCase("Free 40 40", "40x40 40x40")>
+    Public Sub Change_SavesAtTheChosenSize(size As String, expected As String)
+        Dim out = "", f = Listed("a.png b.png@40x30", out)
+        If size.StartsWith("Free") Then
+            Dim parts = size.Split(" "c)
+            Dim typed As Action(Of Form) = Sub(d)
+                                               Dim dd = CType(d, FrmDimensione)
+                                               dd.TextBoxAltezza.Text = parts(1)
+                                               dd.TextBoxLarghezza.Text = parts(2)
+                                               dd.CheckBoxASPratio.Checked = parts.Length > 3
+                                               Click(d, "FORWARD")
+                                           End Sub
+            Answer(typed, typed, typed)
+            f.FreeToolStripMenuItem.PerformClick()
+        Else
+            f.ChangeDimensionToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = size).PerformClick()
+        End If
+        f.ButtonChange.PerformClick()
+        Assert.That(Results(f).Select(Function(r) r.Split(" "c)(2)), [Is].EqualTo(expected.Split(" "c)))
+    End Sub
+
+    <Test>
+    Public Sub ChangeExtensions_Jepg_ConvertsEveryFileToJpeg()
+        Dim out = "", f = Listed("a.png c.bmp", out)
+        f.JEPGTSMI.PerformClick()
+        f.ButtonChange.PerformClick()
+        Assert.That(Results(f), [Is].EqualTo({"img0.jpeg Jpeg 80x60", "img1.jpeg Jpeg 80x60"}))
+    End Sub
+
+    <Test>
+    Public Sub Change_WithNoFilesOrNoOutputFolder_SaysSoAndWritesNothing()
+        Dim f = Main()
+        Answer(Message("[7]", "OK"))
+        f.ButtonChange.PerformClick()
+        Dim out = ""
+        f = Listed("a.png", out)
+        f.OutputDirectory = ""
+        Answer(Message("[9]", "OK"))
+        f.ButtonChange.PerformClick()
+        Assert.That(f.ListBoxRisultati.Items, [Is].Empty)
+        Assert.That(IO.Directory.GetFiles(out), [Is].Empty)
+    End Sub
+
+    <Test>
+    Public Sub SaveAs_WritesTheSelectedFileUnderTheChosenName()
+        Dim out = "", f = Listed("a.jpg", out)
+        f.ListBoxFiles.SelectedIndex = 0
+        Answer(PickFiles(out & "/copy.png"))
+        f.SaveAs2.PerformClick()
+        Answer(PickFiles(out & "/again.jpg"))
+        f.SaveAsTSMI.PerformClick()
+        f.ListBoxRisultati.SelectedIndex = 0
+        Answer(PickFiles(out & "/third.gif"))
+        f.SaveAsToolStripMenuItem.PerformClick()
+        Assert.That(Results(f), [Is].EqualTo({"copy.png Png 80x60", "again.jpg Jpeg 80x60", "third.gif Gif 80x60"}))
+    End Sub
+End Class

@@ -90,7 +90,7 @@ Partial Public Class FrmPrincipale
 
         If BmpToolStripMenuItem.Checked Then TipoFile = "*.bmp"
         If GifToolStripMenuItem.Checked Then TipoFile = "*.gif"
-        If JpgToolStripMenuItem.Checked Then TipoFile = "*.Jpg"
+        If JpgToolStripMenuItem.Checked Then TipoFile = "*.jpg"
         If JepgToolStripMenuItem.Checked Then TipoFile = "*.jpeg"
         If PngToolStripMenuItem.Checked Then TipoFile = "*.png"
         Elenca_Immagini(DirectoryD, TipoFile)
@@ -141,15 +141,15 @@ Partial Public Class FrmPrincipale
             OFD.Filter = "Immagine-Image(*.jpg)|*.jpg|Immagine-Image(*.jpeg)|*.jpeg|immagine-Image(*.bmp)|*.bmp|Immagine-Image(*.gif)|*.gif|Immagine-Image(*.png)|*.png|All Files(*.*)|*.*"
 
         ElseIf TipoFile = "*.bmp" Then
-            OFD.Filter = "|Immagine-Image|*.bmp|"
+            OFD.Filter = "Immagine-Image|*.bmp"
         ElseIf TipoFile = "*.jpg" Then
-            OFD.Filter = "|Immagine-Image|*.jpg|"
+            OFD.Filter = "Immagine-Image|*.jpg"
         ElseIf TipoFile = "*.jepg" Then
-            OFD.Filter = "|Immagine-Image|*.jpeg|"
+            OFD.Filter = "Immagine-Image|*.jpeg"
         ElseIf TipoFile = "*.png" Then
-            OFD.Filter = "|Immagine-Image|*.png|"
+            OFD.Filter = "Immagine-Image|*.png"
         ElseIf TipoFile = "*.gif" Then
-            OFD.Filter = "|Immagine-Image|*.gif|"
+            OFD.Filter = "Immagine-Image|*.gif"
         Else
             MsgBox("The type of image was not understood. [3]")
             Exit Sub

@@ -260,10 +260,10 @@ Partial Public Class FrmPrincipale
             TipoRicerca = "*.gif"
         End If
         If JpgToolStripMenuItem.Checked = True Then
-            TipoRicerca = "*.Jpg"
+            TipoRicerca = "*.jpg"
         End If
         If JepgToolStripMenuItem.Checked = True Then
-            TipoRicerca = "*.Jepg"
+            TipoRicerca = "*.jpeg"
         End If
         If PngToolStripMenuItem.Checked = True Then
             TipoRicerca = "*.png"
@@ -278,11 +278,11 @@ Partial Public Class FrmPrincipale
         If TipoFile = "tutti" Then
             OFD.Filter = "Immagine-Image(*.jpg)|*.jpg|Immagine-Image(*.jpeg)|*.jpeg|immagine-Image(*.bmp)|*.bmp|Immagine-Image(*.gif)|*.gif|Immagine-Image(*.png)|*.png|All Files(*.*)|*.*"
         ElseIf TipoFile = "*.bmp" Then
-            OFD.Filter = "|Immagine-Image|*.bmp|"
+            OFD.Filter = "Immagine-Image|*.bmp"
         ElseIf TipoFile = "*.jpg" Then
-            OFD.Filter = "|Immagine-Image|*.jpg"
+            OFD.Filter = "Immagine-Image|*.jpg"
         ElseIf TipoFile = "*.jepg" Then
-            OFD.Filter = "|Immagine-Image|*.jpeg"
+            OFD.Filter = "Immagine-Image|*.jpeg"
         ElseIf TipoFile = "*.png" Then
             OFD.Filter = "Immagine-Image|*.png"
         ElseIf TipoFile = "*.gif" Then
@@ -337,10 +337,10 @@ Partial Public Class FrmPrincipale
             TipoRicerca = "*.gif"
         End If
         If JpgToolStripMenuItem.Checked = True Then
-            TipoRicerca = "*.Jpg"
+            TipoRicerca = "*.jpg"
         End If
         If JepgToolStripMenuItem.Checked = True Then
-            TipoRicerca = "*.Jepg"
+            TipoRicerca = "*.jpeg"
         End If
         If PngToolStripMenuItem.Checked = True Then
             TipoRicerca = "*.png"

@@ -28,15 +28,15 @@ Partial Public Class FrmPrincipale
             If TipoFile = "tutti" Then
                 OFD.Filter = "Immagine-Image(*.jpg)|*.jpg|Immagine-Image(*.jpeg)|*.jpeg|immagine-Image(*.bmp)|*.bmp|Immagine-Image(*.gif)|*.gif|Immagine-Image(*.png)|*.png|All Files(*.*)|*.*"
             ElseIf TipoFile = "*.bmp" Then
-                OFD.Filter = "|Immagine-Image|*.bmp|"
+                OFD.Filter = "Immagine-Image|*.bmp"
             ElseIf TipoFile = "*.jpg" Then
-                OFD.Filter = "|Immagine-Image|*.jpg|"
+                OFD.Filter = "Immagine-Image|*.jpg"
             ElseIf TipoFile = "*.jepg" Then
-                OFD.Filter = "|Immagine-Image|*.jpeg|"
+                OFD.Filter = "Immagine-Image|*.jpeg"
             ElseIf TipoFile = "*.png" Then
-                OFD.Filter = "|Immagine-Image|*.png|"
+                OFD.Filter = "Immagine-Image|*.png"
             ElseIf TipoFile = "*.gif" Then
-                OFD.Filter = "|Immagine-Image|*.gif|"
+                OFD.Filter = "Immagine-Image|*.gif"
             Else
                 MsgBox("The type of image was not understood. [21]")
                 Exit Sub
@@ -187,8 +187,8 @@ Partial Public Class FrmPrincipale
             If AllToolStripMenuItem.Checked Then Estensioni = "tutti"
             If BmpToolStripMenuItem.Checked Then Estensioni = "*.bmp"
             If GifToolStripMenuItem.Checked Then Estensioni = "*.gif"
-            If JpgToolStripMenuItem.Checked Then Estensioni = "*.Jpg"
-            If JepgToolStripMenuItem.Checked Then Estensioni = "*.Jepg"
+            If JpgToolStripMenuItem.Checked Then Estensioni = "*.jpg"
+            If JepgToolStripMenuItem.Checked Then Estensioni = "*.jpeg"
             If PngToolStripMenuItem.Checked Then Estensioni = "*.png"
 
             SaveAsTSMI.Enabled = True

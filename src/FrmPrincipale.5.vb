@@ -365,16 +365,15 @@ Partial Public Class FrmPrincipale
         ' Renaming needs a non-empty prefix and a number of zero or more.
         If InizioNome = "" Or Numero < 0 Then MsgBox("[30]") : Exit Sub
         For count = 0 To NumeroElementi - 1
-            OriginalFileName = ListBoxRisultati.Items(count)
+            ' The first entry is always the next one to rename: each renamed entry leaves the top
+            ' and Salva_Immagine lists its new name at the end, so the order stays the same.
+            OriginalFileName = ListBoxRisultati.Items(0)
             EstensioneGenerale2 = estrai_estensione(OriginalFileName)
             DirectoryD = estrai_directory(OriginalFileName)
             Dim NewName As String
             Try
-                If Numero = "" Then
-                    NewName = Trim(DirectoryD) + Trim(InizioNome) + Trim(FineNome) + Trim(EstensioneGenerale2)
-                Else
-                    NewName = Trim(DirectoryD) + Trim(InizioNome) + Trim(Str(Numero)) + Trim(FineNome) + Trim(EstensioneGenerale2)
-                End If
+                ' Each file gets its own number, counting up from the one given.
+                NewName = Trim(DirectoryD) + Trim(InizioNome) + Trim(Str(Numero + count)) + Trim(FineNome) + Trim(EstensioneGenerale2)
                 If NewName = "" Then MsgBox("The file was not renamed. [32]") : Exit For
                 ' The new file is written before the old one is deleted, so a failed write leaves
                 ' the original in place.
@@ -392,9 +391,7 @@ Partial Public Class FrmPrincipale
                 MsgBox("The file was not renamed. [31]")
                 Exit For
             End Try
-            ' The renamed entry is taken out of its place and appended to the end of the list.
-            ListBoxRisultati.Items.RemoveAt(count)
-            ListBoxRisultati.Items.Add(NewName)
+            ListBoxRisultati.Items.RemoveAt(0)
         Next
     End Sub
 

@@ -117,4 +117,34 @@ Public Class ChangeTests
         f.SaveAsToolStripMenuItem.PerformClick()
         Assert.That(Results(f), [Is].EqualTo({"copy.png Png 80x60", "again.jpg Jpeg 80x60", "third.gif Gif 80x60"}))
     End Sub
+
+    ''' <summary>Renames the results of an IMG Change with FrmSaveAS, as Rename... does.</summary>
+    Private Function Renamed(prefix As String, postfix As String, ParamArray answers As Action(Of Form)()) As String
+        Dim out = "", f = Listed("a.jpg b.png", out)
+        f.TextBoxNumeroDefault.Text = "10"
+        f.ButtonChange.PerformClick()
+        Answer(Sub(d)
+                   Dim s = CType(d, FrmSaveAS)
+                   s.TextBoxPre.Text = prefix
+                   s.TextBoxNumber.Text = "1"
+                   s.TextBoxPost.Text = postfix
+                   Click(d, "OK")
+               End Sub)
+        Answer(answers)
+        f.RenameTSMI.PerformClick()
+        Dim onDisk = IO.Directory.GetFiles(out).Select(AddressOf IO.Path.GetFileName).OrderBy(Function(n) n)
+        Assert.That(Results(f).Select(Function(r) r.Split(" "c)(0)), [Is].EqualTo(onDisk))
+        Return String.Join(" ", Results(f))
+    End Function
+
+    <Test>
+    Public Sub Rename_GivesEachResultThePrefixAndItsOwnNumber()
+        Assert.That(Renamed("new", ""), [Is].EqualTo("new1.jpg Jpeg 80x60 new2.png Png 80x60"))
+    End Sub
+
+    <Test>
+    Public Sub Rename_AddsThePostfixAndWithNoPrefixRenamesNothing()
+        Assert.That(Renamed("new", "_r"), [Is].EqualTo("new1_r.jpg Jpeg 80x60 new2_r.png Png 80x60"))
+        Assert.That(Renamed("", "", Message("[21]", "OK"), Message("[30]", "OK")), [Is].EqualTo("img10.jpg Jpeg 80x60 img11.png Png 80x60"))
+    End Sub
 End Class

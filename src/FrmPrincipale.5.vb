@@ -64,9 +64,9 @@ Partial Public Class FrmPrincipale
             ' When the loop completes, numeroFOR equals the number of selected paths. The flag is
             ' therefore False only when the menu item is checked and no path was taken.
             If AllFileDimensionToolStripMenuItem.Checked = True And numeroFOR = 0 Then CambiaaTuttiDimensione = False Else CambiaaTuttiDimensione = True
-            Dim percorso2 As String = ""
-            ' The output folder is asked for only when OutputDirectory is blank. The picked path
-            ' goes into percorso2, which starts every saved name.
+            Dim percorso2 As String = OutputDirectory
+            ' percorso2, which starts every saved name, is the chosen output folder. The folder is
+            ' asked for only when OutputDirectory is blank.
             If Trim(OutputDirectory) = "" Then
                 If FBD.ShowDialog = DialogResult.Cancel Then Exit Sub
                 percorso2 = FBD.SelectedPath
@@ -123,12 +123,12 @@ Partial Public Class FrmPrincipale
                     ' passed over without a message and without using a number.
                     If provestensione = ".jpg" Or provestensione = ".jpeg" Then
 
-                        ' Each name is folder + "\" + prefix + number + suffix + extension. Str
+                        ' Each name is folder + "/" + prefix + number + suffix + extension. Str
                         ' adds a leading space to the number, and Trim removes it. With prefix
                         ' "img", start "10", NumeroFiles 2, suffix "_s" and ".jpg" this gives
                         ' "img12_s.jpg".
                         NomeuscitaSave = Trim(percorso2) _
-                    + "\" + Trim(FrmSaveAS.TextBoxPre.Text) _
+                    + "/" + Trim(FrmSaveAS.TextBoxPre.Text) _
                     + Trim(Str(Val(FrmSaveAS.TextBoxNumber.Text) + NumeroFiles)) _
                     + Trim(FrmSaveAS.TextBoxPost.Text) + Trim(provestensione)
                         FrmVisio.PictureBoxGrandezza.Image.Save(NomeuscitaSave, ImageFormat.Jpeg)
@@ -139,7 +139,7 @@ Partial Public Class FrmPrincipale
                     End If
                     If provestensione = ".bmp" Then
                         NomeuscitaSave = Trim(percorso2) _
-                    + "\" + Trim(FrmSaveAS.TextBoxPre.Text) _
+                    + "/" + Trim(FrmSaveAS.TextBoxPre.Text) _
                     + Trim(Str(Val(FrmSaveAS.TextBoxNumber.Text) + NumeroFiles)) _
                     + Trim(FrmSaveAS.TextBoxPost.Text) + Trim(provestensione)
                         FrmVisio.PictureBoxGrandezza.Image.Save(NomeuscitaSave, ImageFormat.Bmp)
@@ -148,7 +148,7 @@ Partial Public Class FrmPrincipale
                     End If
                     If provestensione = ".gif" Then
                         NomeuscitaSave = Trim(percorso2) _
-                   + "\" + Trim(FrmSaveAS.TextBoxPre.Text) _
+                   + "/" + Trim(FrmSaveAS.TextBoxPre.Text) _
                    + Trim(Str(Val(FrmSaveAS.TextBoxNumber.Text) + NumeroFiles)) _
                    + Trim(FrmSaveAS.TextBoxPost.Text) + Trim(provestensione)
                         FrmVisio.PictureBoxGrandezza.Image.Save(NomeuscitaSave, ImageFormat.Gif)
@@ -157,7 +157,7 @@ Partial Public Class FrmPrincipale
                     End If
                     If provestensione = ".png" Then
                         NomeuscitaSave = Trim(percorso2) _
-                    + "\" + Trim(FrmSaveAS.TextBoxPre.Text) _
+                    + "/" + Trim(FrmSaveAS.TextBoxPre.Text) _
                     + Trim(Str(Val(FrmSaveAS.TextBoxNumber.Text) + NumeroFiles)) _
                     + Trim(FrmSaveAS.TextBoxPost.Text) + Trim(provestensione)
                         FrmVisio.PictureBoxGrandezza.Image.Save(NomeuscitaSave, ImageFormat.Png)
@@ -196,9 +196,18 @@ Partial Public Class FrmPrincipale
             Elenca_Immagini(DirectoryD, Estensioni)
             ' "inconcludente" only decides whether cancelling the size dialog below shows a
             ' message.
+            ' As for From Images, the flag is False only when the menu item is checked and no image was
+            ' listed; FrmDimensione then has no image to read its size from.
+            If AllFileDimensionToolStripMenuItem.Checked = True And ListBoxFiles.Items.Count = 0 Then CambiaaTuttiDimensione = False Else CambiaaTuttiDimensione = True
             If Not CambiaaTuttiDimensione Then FileNameWizard = "inconcludente"
             If FrmSaveAS.ShowDialog = DialogResult.Cancel Then MsgBox("The trial was closed. [23]") : Exit Sub
-            Dim numero2 As Integer = CInt(FrmSaveAS.Text)
+            Dim numero2 As Integer
+            ' As for From Images, the output folder is asked for only when none was chosen.
+            If Trim(OutputDirectory) = "" Then
+                If FBD.ShowDialog = DialogResult.Cancel Then Exit Sub
+                OutputDirectory = FBD.SelectedPath
+            End If
+            FrmDimensione.tipo = "wizard"
             If FileNameWizard <> "inconcludente" Then
                 If FrmDimensione.ShowDialog = DialogResult.Cancel Then MsgBox("The trial was closed. [24]") : Exit Sub
             Else
@@ -209,12 +218,19 @@ Partial Public Class FrmPrincipale
             Numerofor = 0
             ' Numero2 starts one below Numero and is raised before each save, so the files get
             ' Numero, Numero+1 and so on in list order. With Numero 5 and three files that is 5,
-            ' 6, 7. Str gives " 5", which is not trimmed here.
+            ' 6, 7. Salva_Immagine takes the type from each name ("saveas") and the size from
+            ' DimensineIMG, so both are set from the wizard's choices for the run and then restored.
             Numero2 = Numero - 1
+            Dim Scelte() As String = {EstensioneGenerale, DimensineIMG}, Estensione As String
+            EstensioneGenerale = "saveas"
+            DimensineIMG = If(FrmDimensione.RB50.Checked, "50%", If(FrmDimensione.RB25.Checked, "25%", "100%"))
             For Numerofor = 0 To counter
                 Numero2 = Numero2 + 1
-                Salva_Immagine(Trim(InizioNome) & Str(Numero2) & Trim(FineNome), ListBoxFiles.Items(Numerofor), ESTdaDentro)
+                Estensione = If(FrmSaveAS.Estensione = "tutti", estrai_estensione(ListBoxFiles.Items(Numerofor)), FrmSaveAS.Estensione)
+                Salva_Immagine(OutputDirectory & "/" & Trim(InizioNome) & Trim(Str(Numero2)) & Trim(FineNome) & Estensione, ListBoxFiles.Items(Numerofor), Estensione)
             Next
+            EstensioneGenerale = Scelte(0)
+            DimensineIMG = Scelte(1)
         End If
     End Sub
     ''' <summary>

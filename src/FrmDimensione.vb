@@ -127,8 +127,9 @@ Public Class FrmDimensione
                         TrovaDimden = Int(Val(Trim(FrmVisio.PictureBoxGrandezza.Image.Height / 100))) * Int(Val(Trim(TextBoxAltezza.Text)))
                         TrovaDimlar = Int(Val(Trim(FrmVisio.PictureBoxGrandezza.Image.Width / 100))) * Int(Val(Trim(TextBoxLarghezza.Text)))
                     Else
-                        TrovaDimden = Int(Val(Trim(FrmVisio.PictureBoxGrandezza.Image.Height)))
-                        TrovaDimlar = Int(Val(Trim(FrmVisio.PictureBoxGrandezza.Image.Width)))
+                        ' The size typed in pixels.
+                        TrovaDimden = Int(Val(Trim(TextBoxAltezza.Text)))
+                        TrovaDimlar = Int(Val(Trim(TextBoxLarghezza.Text)))
                     End If
                     If CheckBoxASPratio.Checked Then
                         App1 = FrmPrincipale.IngAC_IMMAGINE_RIDIMENSIONA(Immagiprima, TrovaDimlar, TrovaDimden, True)

@@ -568,7 +568,11 @@ Partial Public Class FrmPrincipale
     End Sub
 
     Private Sub SaveAsTSMI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsTSMI.Click
+        ' As in the context menus, the chosen name's extension gives the format.
+        Dim Stringa As String = EstensioneGenerale
+        EstensioneGenerale = "saveas"
         Salva_con_Nome(SaveAS)
+        EstensioneGenerale = Stringa
       
     End Sub
 

@@ -39,26 +39,21 @@ Public Class FrmVisio
             End If
             Dim ext As String = Trim(FrmPrincipale.estrai_estensione(file)).ToLower
 
-
-            MsgBox(ext)
-
-
-            ' Only this branch tests ext; the bmp, gif and png branches test
-            ' FrmPrincipale.ESTdaDentro, so the format written for them depends on that field.
+            ' The file's own extension picks the format, so the file keeps its type.
             If ext = ".jpg" Or ext = ".jpeg" Then
                 ' Writes the edited image over the file path selected in the main list.
                 PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Jpeg)
 
             End If
-            If FrmPrincipale.ESTdaDentro = ".bmp" Then
+            If ext = ".bmp" Then
 
                 PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Bmp)
             End If
-            If FrmPrincipale.ESTdaDentro = ".gif" Then
+            If ext = ".gif" Then
                 PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Gif)
             End If
 
-            If FrmPrincipale.ESTdaDentro = ".png" Then
+            If ext = ".png" Then
                 PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Png)
             End If
 
@@ -81,36 +76,45 @@ Public Class FrmVisio
             File_finale = SaveFileDialog1.FileName
             estensione = FrmPrincipale.estrai_estensione(File_finale)
             Me.Text = "Save File Whith name : " & SaveFileDialog1.FileName
-            ' Argument order is the new path, then the source path, then the extension.
+            ' Argument order is the new path, then the source path, then the extension. As for the
+            ' lists' Save as, the chosen name's extension gives the format.
+            Dim Scelta As String = FrmPrincipale.EstensioneGenerale
+            FrmPrincipale.EstensioneGenerale = "saveas"
             FrmPrincipale.Salva_Immagine(File_finale, file, estensione)
+            FrmPrincipale.EstensioneGenerale = Scelta
 
         Catch ex As Exception
             MsgBox("File saving error.[36]")
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Turns a copy of the shown image and shows the copy, so a later Save, Save As or print uses
+    ''' the turned image. Mono's libgdiplus does not flip, and crashes turning a 24-bit (JPEG, BMP)
+    ''' image, once the image has been drawn on screen; a fresh copy has not.
+    ''' </summary>
+    Private Sub Gira(Tipo As RotateFlipType)
+        Dim Girata As Image = CType(PictureBoxGrandezza.Image.Clone(), Image)
+        Girata.RotateFlip(Tipo)
+        PictureBoxGrandezza.Image = Girata
+    End Sub
+
     Private Sub TSBgirasinistra_Click(sender As Object, e As EventArgs) Handles TSBgirasinistra.Click
-        ' RotateFlip changes the bitmap in place, so a later Save, Save As or print uses the
-        ' turned image, and Refresh repaints it.
-        PictureBoxGrandezza.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
-        PictureBoxGrandezza.Refresh()
+        Gira(RotateFlipType.Rotate270FlipNone)
     End Sub
 
     Private Sub TSBgiradestra_Click(sender As Object, e As EventArgs) Handles TSBgiradestra.Click
-        PictureBoxGrandezza.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
-        PictureBoxGrandezza.Refresh()
+        Gira(RotateFlipType.Rotate90FlipNone)
     End Sub
 
     Private Sub TSBflipexact_Click(sender As Object, e As EventArgs) Handles TSBflipexact.Click
         ' Rotate180FlipX gives the same result as RotateNoneFlipY, an upside-down flip.
-        PictureBoxGrandezza.Image.RotateFlip(RotateFlipType.Rotate180FlipX)
-        PictureBoxGrandezza.Refresh()
+        Gira(RotateFlipType.Rotate180FlipX)
     End Sub
 
     Private Sub Rotateflipcontrario_Click(sender As Object, e As EventArgs) Handles Rotateflipcontrario.Click
         ' Mirrors the image left to right.
-        PictureBoxGrandezza.Image.RotateFlip(RotateFlipType.RotateNoneFlipX)
-        PictureBoxGrandezza.Refresh()
+        Gira(RotateFlipType.RotateNoneFlipX)
     End Sub
 
     Private Sub TSBPrint_Click(sender As Object, e As EventArgs) Handles TSBPrint.Click
@@ -128,7 +132,8 @@ Public Class FrmVisio
     End Sub
     Private Sub pd_PrintPagePicture(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
         Try
-            ev.Graphics.DrawImage(PictureBoxGrandezza.Image, PictureBoxGrandezza.Image.Width, PictureBoxGrandezza.Image.Height)
+            ' At the top left, at its own size, as the main window prints.
+            ev.Graphics.DrawImage(PictureBoxGrandezza.Image, 10, 10, PictureBoxGrandezza.Image.Width, PictureBoxGrandezza.Image.Height)
             ' Always prints a single page.
             ev.HasMorePages = False
         Catch ex As Exception

@@ -110,12 +110,12 @@ Public Class ChangeTests
         f.ListBoxFiles.SelectedIndex = 0
         Answer(PickFiles(out & "/copy.png"))
         f.SaveAs2.PerformClick()
-        Answer(PickFiles(out & "/again.jpg"))
+        Answer(PickFiles(out & "/again.bmp"))
         f.SaveAsTSMI.PerformClick()
         f.ListBoxRisultati.SelectedIndex = 0
         Answer(PickFiles(out & "/third.gif"))
         f.SaveAsToolStripMenuItem.PerformClick()
-        Assert.That(Results(f), [Is].EqualTo({"copy.png Png 80x60", "again.jpg Jpeg 80x60", "third.gif Gif 80x60"}))
+        Assert.That(Results(f), [Is].EqualTo({"copy.png Png 80x60", "again.bmp Bmp 80x60", "third.gif Gif 80x60"}))
     End Sub
 
     ''' <summary>Renames the results of an IMG Change with FrmSaveAS, as Rename... does.</summary>

@@ -105,7 +105,7 @@ Module Ui
 
     Function Find(Of T As Control)(parent As Control, text As String) As T
         For Each c As Control In parent.Controls
-            If TypeOf c Is T AndAlso c.Text.Replace("&", "") = text Then Return CType(c, T)
+            If TypeOf c Is T AndAlso c.Text.Replace("&", "").Trim = text Then Return CType(c, T)
             Dim inner = Find(Of T)(c, text)
             If inner IsNot Nothing Then Return inner
         Next
@@ -158,7 +158,10 @@ Module Ui
             Dim path = IO.Path.Combine(dir, n.Split("@"c)(0))
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
             Using b As New Bitmap(size(0), size(1))
-                b.SetPixel(0, 0, Color.Red)
+                Using g = Graphics.FromImage(b)
+                    g.Clear(Color.Red)
+                    g.FillRectangle(Brushes.Blue, 0, 0, size(0) \ 2, size(1) \ 2)
+                End Using
                 b.Save(path, Format(path))
             End Using
         Next
@@ -172,6 +175,19 @@ Module Ui
             Case ".gif" : Return Imaging.ImageFormat.Gif
             Case Else : Return Imaging.ImageFormat.Bmp
         End Select
+    End Function
+
+    ''' <summary>The corner of an image that holds the blue quarter drawn by Images.</summary>
+    Function Corner(img As Image) As String
+        Dim b = CType(img, Bitmap), w = b.Width - 1, h = b.Height - 1
+        Return {"top left", "top right", "bottom left", "bottom right"}(Array.FindIndex({b.GetPixel(0, 0), b.GetPixel(w, 0), b.GetPixel(0, h), b.GetPixel(w, h)}, Function(c) c.B > 200 And c.R < 50))
+    End Function
+
+    ''' <summary>The first page that a print preview window shows.</summary>
+    Function PreviewPage(preview As Form) As Bitmap
+        Dim control = CType(preview, PrintPreviewDialog).PrintPreviewControl
+        Dim pages = CType(control.GetType.GetField("page_infos", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(control), Printing.PreviewPageInfo())
+        Return CType(pages(0).Image, Bitmap)
     End Function
 
     ''' <summary>The format a file really holds, and its size.</summary>

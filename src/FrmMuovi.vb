@@ -30,11 +30,10 @@ Public Class FrmMuovi
 
         If RBatthetop.Checked = True Then
 
-            ' Setting TopIndex only scrolls the list so the selected row is the first one visible.
-            ' The order of items is unchanged.
-            If Not FrmPrincipale.ListBoxFiles.TopIndex = FrmPrincipale.ListBoxFiles.SelectedIndex Then
-                FrmPrincipale.ListBoxFiles.TopIndex = FrmPrincipale.ListBoxFiles.SelectedIndex
-            End If
+            ' The selected file moves to the first place.
+            TmpStr = FrmPrincipale.ListBoxFiles.Items(FrmPrincipale.ListBoxFiles.SelectedIndex)
+            FrmPrincipale.ListBoxFiles.Items.RemoveAt(FrmPrincipale.ListBoxFiles.SelectedIndex)
+            FrmPrincipale.ListBoxFiles.Items.Insert(0, TmpStr)
         ElseIf RBatthebottom.Checked = True Then
 
             ' The text is read before RemoveAt, since the selected index no longer points to it
@@ -48,13 +47,11 @@ Public Class FrmMuovi
 
             nIndex = FrmPrincipale.ListBoxFiles.SelectedIndex
             If nIndex = -1 Or nIndex > FrmPrincipale.ListBoxFiles.Items.Count - 1 Then Exit Sub
-            Dim nNewIndex As Integer = CInt(Val(NumericUpDown1.Value))
-            ' The copy is inserted before the old entry is removed. If it lands at or before the
-            ' old entry, the old entry shifts down one place. For example, an item at 2 inserted
-            ' at 0 is then removed from 3.
-            FrmPrincipale.ListBoxFiles.Items.Insert(nNewIndex, TmpStr)
-            If nNewIndex <= nIndex Then nIndex += 1
+            ' NumericUpDown1 counts from 1, the list's index from 0. The entry is removed before it
+            ' is inserted, so it lands at the place given whether it moves up or down.
+            Dim nNewIndex As Integer = CInt(Val(NumericUpDown1.Value)) - 1
             FrmPrincipale.ListBoxFiles.Items.RemoveAt(nIndex)
+            FrmPrincipale.ListBoxFiles.Items.Insert(nNewIndex, TmpStr)
 
 
         End If
@@ -99,9 +96,10 @@ Public Class FrmMuovi
 
         If FrmPrincipale.ListBoxFiles.SelectedIndex = -1 Then Exit Sub
 
-        If FrmPrincipale.ListBoxFiles.TopIndex <> FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value)) Then
-            FrmPrincipale.ListBoxFiles.TopIndex = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value))
-        End If
+        ' The file at the position given, counted from 1, moves to the first place.
+        Dim TmpStr As String = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value) - 1)
+        FrmPrincipale.ListBoxFiles.Items.RemoveAt(Val(NUDPOS.Value) - 1)
+        FrmPrincipale.ListBoxFiles.Items.Insert(0, TmpStr)
 
     End Sub
 
@@ -110,12 +108,12 @@ Public Class FrmMuovi
     End Sub
 
     ''' <summary>
-    ''' Uses the NUDPOS value directly as the list index, whatever is selected.
+    ''' Moves the file at the NUDPOS position, counted from 1, to the end, whatever is selected.
     ''' </summary>
     Private Sub ButtonBottom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBottom.Click
         Dim TmpStr As String
-        TmpStr = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value))
-        FrmPrincipale.ListBoxFiles.Items.RemoveAt(Val(NUDPOS.Value))
+        TmpStr = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value) - 1)
+        FrmPrincipale.ListBoxFiles.Items.RemoveAt(Val(NUDPOS.Value) - 1)
         FrmPrincipale.ListBoxFiles.Items.Add(TmpStr)
     End Sub
 

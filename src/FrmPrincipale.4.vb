@@ -107,17 +107,10 @@ Partial Public Class FrmPrincipale
         ' appended. Example: "c:\a\pic.png" with ".png" becomes "c:\a\pic".
         Estensioneold = Len(Estensione)
         lunghezza = Len(NomenuovoDir)
-        If Estensioneold = 4 Then
-            nuovonome = Mid(NomenuovoDir, 1, lunghezza - (Estensioneold))
-            ' From here Estensione holds the target extension, and it alone picks the encoder
-            ' below.
-            Estensione = Trim(EstensioneFinale).ToLower
-            NomenuovoDir = (nuovonome & EstensioneFinale).ToLower
-        Else
-            nuovonome = Mid(NomenuovoDir, 1, lunghezza - Estensioneold)
-            Estensione = Trim(EstensioneFinale).ToLower
-            NomenuovoDir = (nuovonome & EstensioneFinale).ToLower
-        End If
+        nuovonome = Mid(NomenuovoDir, 1, lunghezza - (Estensioneold))
+        ' From here Estensione holds the target extension, and it alone picks the encoder below.
+        Estensione = Trim(EstensioneFinale).ToLower
+        NomenuovoDir = (nuovonome & EstensioneFinale).ToLower
         Try
             If Estensione = ".jpg" Or Estensione = ".jpeg" Then
                 PictureBoxVisio.Image.Save(NomenuovoDir, Imaging.ImageFormat.Jpeg)

@@ -17,7 +17,7 @@ Public Class JobsTests
         Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
                                     Dim main = Application.OpenForms.OfType(Of FrmPrincipale).FirstOrDefault
-                                    If main Is Nothing OrElse Not main.Visible OrElse TopModal() IsNot Nothing Then Return
+                                    If main Is Nothing OrElse Not main.Visible OrElse TopWindow() IsNot Nothing Then Return
                                     closer.Stop()
                                     files = main.ListBoxFiles.Items.Count
                                     results = main.ListBoxRisultati.Items.Count

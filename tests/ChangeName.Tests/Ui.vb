@@ -26,7 +26,7 @@ Module Ui
     End Sub
 
     Private Sub Watch_Tick(sender As Object, e As EventArgs) Handles Watch.Tick
-        Dim top = TopModal()
+        Dim top = TopWindow()
         If top Is Nothing Then TopSince = Date.Now : Return
         If Answers.Count > 0 AndAlso top IsNot LastAnswered Then
             Dim act = Answers.Dequeue()
@@ -55,7 +55,7 @@ Module Ui
         If sender Is LastAnswered Then LastAnswered = Nothing
     End Sub
 
-    Function TopModal() As Form
+    Function TopWindow() As Form
         Dim open = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso Not TypeOf f Is ChangeName.FrmPrincipale).ToList
         Return open.LastOrDefault
     End Function

@@ -189,12 +189,14 @@ Partial Public Class FrmPrincipale
         Dim Lunghezza As Integer = Len(NomeDir)
         i = 0
         Dim valore As String
-        For i = 1 To Lunghezza
+        ' Only the file name, after the last "/" or "\", is searched: a dot in a folder is not one.
+        Limite = Math.Max(InStrRev(NomeDir, "/"), InStrRev(NomeDir, "\"))
+        For i = Limite + 1 To Lunghezza
             Simbolo = Mid(NomeDir, i, 1)
             If Simbolo = "." Then
-                ' The scan runs from the left, so the first dot anywhere in the string decides,
-                ' directories included, and the result keeps its leading dot. For example, "a.jpg"
-                ' gives ".jpg" and "a.b.png" gives ".b.png". It returns "" when there is no dot.
+                ' The scan runs from the left, so the first dot in the file name decides, and the
+                ' result keeps its leading dot. For example, "a.jpg" gives ".jpg" and "a.b.png"
+                ' gives ".b.png". It returns "" when there is no dot.
                 ' Mid counts from 1 and Substring from 0, so the dot is at i - 1.
                 valore = NomeDir.Substring(i - 1, Lunghezza - i + 1)
                 Return valore

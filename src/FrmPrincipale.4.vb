@@ -49,9 +49,11 @@ Partial Public Class FrmPrincipale
         Dim immagineRidimensionata As Drawing.Image
 
 
-        NomenuovoDir = NomenuovoDir.ToLower
+        ' Only the file name is lowercased: on Linux a folder's name keeps its case.
+        Dim Cartella As Integer = Math.Max(InStrRev(NomenuovoDir, "/"), InStrRev(NomenuovoDir, "\"))
+        NomenuovoDir = Mid(NomenuovoDir, 1, Cartella) & Mid(NomenuovoDir, Cartella + 1).ToLower
         Estensione = Estensione.ToLower
-        ' The check uses the name as passed, lowercased and before its extension is swapped.
+        ' The check uses the name as passed, its file name lowercased, before its extension is swapped.
         If IO.File.Exists(NomenuovoDir) Then
 
             Dim q As VariantType = MsgBox("File name exists, you want to overwrite it. [6]", MsgBoxStyle.YesNo, "R")
@@ -110,7 +112,7 @@ Partial Public Class FrmPrincipale
         nuovonome = Mid(NomenuovoDir, 1, lunghezza - (Estensioneold))
         ' From here Estensione holds the target extension, and it alone picks the encoder below.
         Estensione = Trim(EstensioneFinale).ToLower
-        NomenuovoDir = (nuovonome & EstensioneFinale).ToLower
+        NomenuovoDir = nuovonome & EstensioneFinale.ToLower
         Try
             If Estensione = ".jpg" Or Estensione = ".jpeg" Then
                 PictureBoxVisio.Image.Save(NomenuovoDir, Imaging.ImageFormat.Jpeg)
@@ -131,7 +133,7 @@ Partial Public Class FrmPrincipale
         End Try
 
 
-        ' Lists the final lowercased name, with the resolved extension.
+        ' Lists the final name, its file name lowercased, with the resolved extension.
         ListBoxRisultati.Items.Add(NomenuovoDir)
 
 

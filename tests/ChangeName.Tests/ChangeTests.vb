@@ -9,12 +9,13 @@ Public Class ChangeTests
         Done()
     End Sub
 
-    ''' <summary>Lists the files through File > Open Files... and chooses a new output folder.</summary>
+    ''' <summary>Lists the files through File > Open Files... and chooses a new output folder; both
+    ''' folders have a dot and a capital letter in their names.</summary>
     Private Function Listed(names As String, ByRef out As String) As FrmPrincipale
-        Dim f = Main(), dir = Images(names.Split(" "c))
+        Dim f = Main(), dir = Images(names.Split(" "c).Select(Function(n) "In.Dir/" & n).ToArray) & "/In.Dir"
         Answer(PickFiles(names.Split(" "c).Select(Function(n) dir & "/" & n.Split("@"c)(0)).ToArray))
         f.OpenFilesToolStripMenuItem.PerformClick()
-        out = Images()
+        out = IO.Directory.CreateDirectory(Images() & "/Out.Dir").FullName
         f.FBD.SelectedPath = out
         Answer(Sub(d) Click(d, "OK"))
         f.OpenToolStripMenuItem.PerformClick()

@@ -39,6 +39,7 @@ Public Class FrmCustom
                 Exit Sub
             End If
             FrmPrincipale.InizioNome = CStr(Trim(TextBoxNome1.Text))
+            FrmPrincipale.FineNome = ""
             ' Val reads only leading digits, so "12abc" gives 12 and "abc" gives 0, which passes
             ' the check. CInt rounds "2.5" to 2 and throws on values outside Int32.
             FrmPrincipale.Numero = CInt(Val(Trim(TextBoxNum1.Text)))

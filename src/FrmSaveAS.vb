@@ -23,6 +23,7 @@ Public Class FrmSaveAS
         ' A negative number fails both checks, so no name part is stored.
         If Trim(Me.TextBoxPre.Text) <> "" And Val(Trim(Me.TextBoxNumber.Text)) > -1 And Trim(Me.TextBoxPost.Text) = "" Then
             FrmPrincipale.InizioNome = Trim(Me.TextBoxPre.Text)
+            FrmPrincipale.FineNome = ""
 
             ' Val reads only leading digits and gives 0 for blank or non-numeric text, so "12abc"
             ' becomes 12. CInt rounds half to even ("2.5" gives 2) and throws above the Integer

@@ -35,6 +35,20 @@ Public Class ChangeTests
         Assert.That(f.ListBoxRisultati.Items(0), [Is].EqualTo(out & "/img10.jpg"))
     End Sub
 
+    ''' <summary>Answers CUstom with a name and a number, or a prefix, a number and a postfix.</summary>
+    Private Function CustomName(text As String) As Action(Of Form)
+        Dim parts = text.Split(" "c)
+        Return Sub(d)
+                   Dim c = CType(d, FrmCustom)
+                   If parts.Length = 2 Then
+                       c.TextBoxNome1.Text = parts(0) : c.TextBoxNum1.Text = parts(1)
+                   Else
+                       c.TextBoxPrefix.Text = parts(0) : c.TextBoxStartNumber.Text = parts(1) : c.TextBoxPostfix.Text = parts(2)
+                   End If
+                   Click(d, "OK")
+               End Sub
+    End Function
+
     <TestCase("FIG", "", "fig7.jpg fig8.png")>
     <TestCase("name", "photo 7", "photo7.jpg photo8.png")>
     <TestCase("prefix", "pre 7 post", "pre7post.jpg pre8post.png")>
@@ -43,16 +57,9 @@ Public Class ChangeTests
         f.TextBoxNumeroDefault.Text = "7"
         If pattern = "FIG" Then f.RBfig.Checked = True
         If custom <> "" Then
-            Dim parts = custom.Split(" "c)
-            Answer(Sub(d)
-                       Dim c = CType(d, FrmCustom)
-                       If parts.Length = 2 Then
-                           c.TextBoxNome1.Text = parts(0) : c.TextBoxNum1.Text = parts(1)
-                       Else
-                           c.TextBoxPrefix.Text = parts(0) : c.TextBoxStartNumber.Text = parts(1) : c.TextBoxPostfix.Text = parts(2)
-                       End If
-                       Click(d, "OK")
-                   End Sub)
+            ' A postfix given before does not reach a name given without one.
+            Answer(CustomName("old 1 _s"), CustomName(custom))
+            f.Button1.PerformClick()
             f.Button1.PerformClick()
         End If
         f.ButtonChange.PerformClick()
@@ -119,10 +126,11 @@ Public Class ChangeTests
         Assert.That(Results(f), [Is].EqualTo({"copy.png Png 80x60", "again.bmp Bmp 80x60", "third.gif Gif 80x60"}))
     End Sub
 
-    ''' <summary>Renames the results of an IMG Change with FrmSaveAS, as Rename... does.</summary>
-    Private Function Renamed(prefix As String, postfix As String, ParamArray answers As Action(Of Form)()) As String
+    ''' <summary>Renames the results of an IMG Change, or of a CUstom one, with FrmSaveAS, as Rename... does.</summary>
+    Private Function Renamed(custom As String, prefix As String, postfix As String, ParamArray answers As Action(Of Form)()) As String
         Dim out = "", f = Listed("a.jpg b.png", out)
         f.TextBoxNumeroDefault.Text = "10"
+        If custom <> "" Then Answer(CustomName(custom)) : f.Button1.PerformClick()
         f.ButtonChange.PerformClick()
         Answer(Sub(d)
                    Dim s = CType(d, FrmSaveAS)
@@ -140,12 +148,13 @@ Public Class ChangeTests
 
     <Test>
     Public Sub Rename_GivesEachResultThePrefixAndItsOwnNumber()
-        Assert.That(Renamed("new", ""), [Is].EqualTo("new1.jpg Jpeg 80x60 new2.png Png 80x60"))
+        ' With an empty post, the postfix of the earlier names is not added.
+        Assert.That(Renamed("pre 10 _s", "new", ""), [Is].EqualTo("new1.jpg Jpeg 80x60 new2.png Png 80x60"))
     End Sub
 
     <Test>
     Public Sub Rename_AddsThePostfixAndWithNoPrefixRenamesNothing()
-        Assert.That(Renamed("new", "_r"), [Is].EqualTo("new1_r.jpg Jpeg 80x60 new2_r.png Png 80x60"))
-        Assert.That(Renamed("", "", Message("[21]", "OK"), Message("[30]", "OK")), [Is].EqualTo("img10.jpg Jpeg 80x60 img11.png Png 80x60"))
+        Assert.That(Renamed("", "new", "_r"), [Is].EqualTo("new1_r.jpg Jpeg 80x60 new2_r.png Png 80x60"))
+        Assert.That(Renamed("", "", "", Message("[21]", "OK"), Message("[30]", "OK")), [Is].EqualTo("img10.jpg Jpeg 80x60 img11.png Png 80x60"))
     End Sub
 End Class

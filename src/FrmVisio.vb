@@ -37,29 +37,34 @@ Public Class FrmVisio
                 MsgBox("No files have been selected. [36]")
                 Exit Sub
             End If
-            Dim ext As String = Trim(FrmPrincipale.estrai_estensione(file)).ToLower
-
-            ' The file's own extension picks the format, so the file keeps its type.
-            If ext = ".jpg" Or ext = ".jpeg" Then
-                ' Writes the edited image over the file path selected in the main list.
-                PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Jpeg)
-
-            End If
-            If ext = ".bmp" Then
-
-                PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Bmp)
-            End If
-            If ext = ".gif" Then
-                PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Gif)
-            End If
-
-            If ext = ".png" Then
-                PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Png)
-            End If
+            ' Writes the edited image over the file path selected in the main list.
+            Salva(file)
 
         Catch ex As Exception
             MsgBox("The file extension was not understood. [56]  " & ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>Writes the image as the viewer shows it to the file, for Save and Save As.</summary>
+    Private Sub Salva(file As String)
+        Dim ext As String = Trim(FrmPrincipale.estrai_estensione(file)).ToLower
+
+        ' The file's own extension picks the format, so the file keeps its type.
+        If ext = ".jpg" Or ext = ".jpeg" Then
+            PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Jpeg)
+
+        End If
+        If ext = ".bmp" Then
+
+            PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Bmp)
+        End If
+        If ext = ".gif" Then
+            PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Gif)
+        End If
+
+        If ext = ".png" Then
+            PictureBoxGrandezza.Image.Save(file, Imaging.ImageFormat.Png)
+        End If
     End Sub
 
     Private Sub FrmVisio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -69,19 +74,13 @@ Public Class FrmVisio
     Private Sub TSBsaveas_Click(sender As Object, e As EventArgs) Handles TSBsaveas.Click
         Try
             Dim file As String = FrmPrincipale.ListBoxFiles.Items(FrmPrincipale.ListBoxFiles.SelectedIndex)
-            Dim estensione As String
             Dim File_finale As String
             SaveFileDialog1.Filter = "Immagine-Image(*.jpg)|*.jpg|Immagine-Image(*.jpeg)|*.jpeg|immagine-Image(*.bmp)|*.bmp|Immagine-Image(*.gif)|*.gif|Immagine-Image(*.png)|*.png|All Files(*.*)|*.*"
             If SaveFileDialog1.ShowDialog = DialogResult.Cancel Then Exit Sub
             File_finale = SaveFileDialog1.FileName
-            estensione = FrmPrincipale.estrai_estensione(File_finale)
             Me.Text = "Save File Whith name : " & SaveFileDialog1.FileName
-            ' Argument order is the new path, then the source path, then the extension. As for the
-            ' lists' Save as, the chosen name's extension gives the format.
-            Dim Scelta As String = FrmPrincipale.EstensioneGenerale
-            FrmPrincipale.EstensioneGenerale = "saveas"
-            FrmPrincipale.Salva_Immagine(File_finale, file, estensione)
-            FrmPrincipale.EstensioneGenerale = Scelta
+            ' The shown image, in the format of the chosen name's extension.
+            Salva(File_finale)
 
         Catch ex As Exception
             MsgBox("File saving error.[36]")

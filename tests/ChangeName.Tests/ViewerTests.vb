@@ -27,15 +27,17 @@ Public Class ViewerTests
         Viewed(dir & "/b.png", Sub(v)
                                    v.TSBgiradestra.PerformClick()
                                    shown = Corner(v.PictureBoxGrandezza.Image)
-                                   v.TSBsalva.PerformClick()
                                    Answer(PickFiles(dir & "/copy.jpg"))
                                    v.TSBsaveas.PerformClick()
+                                   v.TSBsalva.PerformClick()
                                End Sub)
         Assert.That(shown, [Is].EqualTo("top right"))
+        For Each saved In {"b.png", "copy.jpg"}
+            Using img = Image.FromFile(dir & "/" & saved)
+                Assert.That(Corner(img), [Is].EqualTo("top right"))
+            End Using
+        Next
         Assert.That(Kind(dir & "/b.png"), [Is].EqualTo("Png 60x80"))
-        Using saved = Image.FromFile(dir & "/b.png")
-            Assert.That(Corner(saved), [Is].EqualTo("top right"))
-        End Using
         Assert.That(Kind(dir & "/copy.jpg"), [Is].EqualTo("Jpeg 60x80"))
     End Sub
 

@@ -376,7 +376,7 @@ Partial Public Class FrmPrincipale
 
         Dim NumeroElementi As Integer
         FrmSaveAS.ButtonForward.Text = "&OK"
-        FrmSaveAS.ShowDialog()
+        If FrmSaveAS.ShowDialog() = DialogResult.Cancel Then Exit Sub
         NumeroElementi = ListBoxRisultati.Items.Count
         ' Renaming needs a non-empty prefix and a number of zero or more.
         If InizioNome = "" Or Numero < 0 Then MsgBox("[30]") : Exit Sub
@@ -391,11 +391,13 @@ Partial Public Class FrmPrincipale
                 ' Each file gets its own number, counting up from the one given.
                 NewName = Trim(DirectoryD) + Trim(InizioNome) + Trim(Str(Numero + count)) + Trim(FineNome) + Trim(EstensioneGenerale2)
                 If NewName = "" Then MsgBox("The file was not renamed. [32]") : Exit For
-                ' The new file is written before the old one is deleted, so a failed write leaves
-                ' the original in place.
+                ' The new file is written before the old one is deleted. Salva_Immagine lists the new
+                ' name unless it stops before saving (overwrite answered No): then the old file stays
+                ' and the run stops. A file saved under its own name is kept.
                 Salva_Immagine(NewName, OriginalFileName, EstensioneGenerale2)
+                If ListBoxRisultati.Items.Count = NumeroElementi Then Exit For
                 Try
-                    System.IO.File.Delete(OriginalFileName)
+                    If ListBoxRisultati.Items(NumeroElementi) <> OriginalFileName Then System.IO.File.Delete(OriginalFileName)
                 Catch ex As Exception
                     ' If the old file cannot be deleted, the new name is listed next to the old
                     ' entry and the run stops.

@@ -126,7 +126,8 @@ Public Class ChangeTests
         Assert.That(Results(f), [Is].EqualTo({"copy.png Png 80x60", "again.bmp Bmp 80x60", "third.gif Gif 80x60"}))
     End Sub
 
-    ''' <summary>Renames the results of an IMG Change, or of a CUstom one, with FrmSaveAS, as Rename... does.</summary>
+    ''' <summary>Renames the results of an IMG Change, or of a CUstom one, with FrmSaveAS, as Rename... does;
+    ''' with no prefix given (Nothing), FrmSaveAS is cancelled.</summary>
     Private Function Renamed(custom As String, prefix As String, postfix As String, ParamArray answers As Action(Of Form)()) As String
         Dim out = "", f = Listed("a.jpg b.png", out)
         f.TextBoxNumeroDefault.Text = "10"
@@ -134,6 +135,7 @@ Public Class ChangeTests
         f.ButtonChange.PerformClick()
         Answer(Sub(d)
                    Dim s = CType(d, FrmSaveAS)
+                   If prefix Is Nothing Then Click(d, "Cancel") : Return
                    s.TextBoxPre.Text = prefix
                    s.TextBoxNumber.Text = "1"
                    s.TextBoxPost.Text = postfix
@@ -156,5 +158,14 @@ Public Class ChangeTests
     Public Sub Rename_AddsThePostfixAndWithNoPrefixRenamesNothing()
         Assert.That(Renamed("", "new", "_r"), [Is].EqualTo("new1_r.jpg Jpeg 80x60 new2_r.png Png 80x60"))
         Assert.That(Renamed("", "", "", Message("[21]", "OK"), Message("[30]", "OK")), [Is].EqualTo("img10.jpg Jpeg 80x60 img11.png Png 80x60"))
+    End Sub
+
+    <Test>
+    Public Sub Rename_CancelledOrToTheNamesTheFilesHave_KeepsEveryFile()
+        Assert.That(Renamed("pre 5 _s", Nothing, ""), [Is].EqualTo("pre5_s.jpg Jpeg 80x60 pre6_s.png Png 80x60"))
+        Dim yes = Message("[6]", "Yes")
+        Assert.That(Renamed("ren 1", "ren", "", yes, yes), [Is].EqualTo("ren1.jpg Jpeg 80x60 ren2.png Png 80x60"))
+        ' After No the run stops, and the first file stays at the top of the list.
+        Assert.That(Renamed("ren 1", "ren", "", Message("[6]", "No")), [Is].EqualTo("ren1.jpg Jpeg 80x60 ren2.png Png 80x60"))
     End Sub
 End Class

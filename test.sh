@@ -3,9 +3,6 @@
 source "$(dirname "$0")/setup.sh"
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 set +e
-# Mono's file dialogs reopen the folder kept in ~/.mono/mwf_config; under the tests that stalls the
-# first dialog of a run, so each run starts without it.
-rm -f ~/.mono/mwf_config
 log=$(mktemp)
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono "$packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" \
   tests/ChangeName.Tests/bin/Release/net48/ChangeName.Tests.dll --noresult | tee "$log"

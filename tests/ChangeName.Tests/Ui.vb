@@ -10,6 +10,7 @@ Module Ui
     Private WithEvents Watch As Timer
     Private LastAnswered As Form
     Private TopSince As Date
+    Private Const NotPublic As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
 
     ''' <summary>The program's default form instances.</summary>
     ReadOnly Property Forms As MyProject.MyForms
@@ -112,8 +113,17 @@ Module Ui
         Return Nothing
     End Function
 
+    ''' <summary>Presses the button. A file dialog's buttons stop its thumbnail thread under a lock that the
+    ''' thread holds while it waits for this window thread: so the thread is told to stop first, and the
+    ''' lock is taken once free and kept until the button has been pressed.</summary>
     Sub Click(f As Form, text As String)
+        Dim view = f.Controls.OfType(Of ListView).FirstOrDefault
+        Dim creator = view?.GetType.GetField("thumbCreator", NotPublic)?.GetValue(view)
+        Dim lock = If(creator Is Nothing, New Object, creator.GetType.GetField("lockobject", NotPublic).GetValue(creator))
+        If creator IsNot Nothing Then creator.GetType.GetField("stopped", NotPublic).SetValue(creator, True)
+        Until(Function() Threading.Monitor.IsEntered(lock) OrElse Threading.Monitor.TryEnter(lock))
         Find(Of Button)(f, text).PerformClick()
+        Threading.Monitor.Exit(lock)
     End Sub
 
     Sub Close(f As Form)

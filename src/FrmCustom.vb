@@ -34,21 +34,21 @@ Public Class FrmCustom
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Panel1.BackColor = Color.Red Then
-            If Trim(TextBoxNome1.Text) = "" Or Val(TextBoxNum1.Text) < 0 Then
+            If Trim(TextBoxNome1.Text) = "" Or Val(TextBoxNum1.Text) < 0 Or Val(TextBoxNum1.Text) > Integer.MaxValue Then
                 MsgBox("The file name is empty or null.  [3]")
                 Exit Sub
             End If
             FrmPrincipale.InizioNome = CStr(Trim(TextBoxNome1.Text))
             FrmPrincipale.FineNome = ""
             ' Val reads only leading digits, so "12abc" gives 12 and "abc" gives 0, which passes
-            ' the check. CInt rounds "2.5" to 2 and throws on values outside Int32.
+            ' the check. CInt rounds "2.5" to 2; the check keeps the value inside Int32.
             FrmPrincipale.Numero = CInt(Val(Trim(TextBoxNum1.Text)))
             ' Str gives a non-negative number a leading space, which Trim removes, so base "photo"
             ' with 7 gives "photo7".
             FrmPrincipale.TextBoxRis.Text = FrmPrincipale.InizioNome + Trim(Str(FrmPrincipale.Numero))
         ElseIf Panel2.BackColor = Color.Red Then
             ' In this pattern the suffix must also be non-empty.
-            If Trim(TextBoxPrefix.Text) = "" Or Trim(TextBoxPostfix.Text) = "" Or Val(Trim(TextBoxStartNumber.Text)) < 0 Then
+            If Trim(TextBoxPrefix.Text) = "" Or Trim(TextBoxPostfix.Text) = "" Or Val(Trim(TextBoxStartNumber.Text)) < 0 Or Val(Trim(TextBoxStartNumber.Text)) > Integer.MaxValue Then
                 MsgBox("One of the data to be entered is empty or null.  [4]")
                 Exit Sub
             End If
@@ -56,8 +56,11 @@ Public Class FrmCustom
             FrmPrincipale.FineNome = CStr(Trim(TextBoxPostfix.Text))
             FrmPrincipale.Numero = CInt(Val(Trim(TextBoxStartNumber.Text)))
             FrmPrincipale.TextBoxRis.Text = FrmPrincipale.InizioNome + Trim(Str(FrmPrincipale.Numero)) + FrmPrincipale.FineNome
+        Else
+            ' With no panel Red no pattern is chosen, and nothing changes.
+            Exit Sub
         End If
-        ' These steps run whichever panel is Red.
+        ' These steps run when one of the panels is Red.
         FrmPrincipale.RBfig.Checked = False
         FrmPrincipale.RBimg.Checked = False
         FrmPrincipale.Selezione_Custom = True

@@ -17,6 +17,15 @@ Public Class FrmDimensione
         Close()
     End Sub
 
+    ''' <summary>
+    ''' Lets go of the image that Load read, and of its file; Load reads it again on the next show.
+    ''' </summary>
+    Private Sub FrmDimensione_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim Immagine As Image = PictureBoxIMM.Image
+        PictureBoxIMM.Image = Nothing
+        If Immagine IsNot Nothing Then Immagine.Dispose()
+    End Sub
+
     Private Sub FrmDimensione_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If tipo = "wizard" Then
             If FrmPrincipale.CambiaaTuttiDimensione = True Then
@@ -24,7 +33,7 @@ Public Class FrmDimensione
                 ButtonfORWARD.Text = "&OK"
                 Panel2.Visible = False
             Else
-                ' Image.FromFile keeps the file locked until this image is disposed.
+                ' Image.FromFile keeps the file locked until this image is disposed, on closing.
                 PictureBoxIMM.Image = Image.FromFile(FrmPrincipale.FileNameWizard)
                 TextBoxAltezza.Text = Str(PictureBoxIMM.Image.Height)
                 TextBoxLarghezza.Text = Str(PictureBoxIMM.Image.Width)
@@ -121,11 +130,10 @@ Public Class FrmDimensione
                     Immagiprima = FrmVisio.PictureBoxGrandezza.Image
 
                     If CheckBoxPixel.Checked = False Then
-                        ' The size is truncated to whole hundredths before it is multiplied by the
-                        ' percentage. For example, a height of 850 at 50 gives Int(8.5) = 8, then
-                        ' 8 x 50 = 400.
-                        TrovaDimden = Int(Val(Trim(FrmVisio.PictureBoxGrandezza.Image.Height / 100))) * Int(Val(Trim(TextBoxAltezza.Text)))
-                        TrovaDimlar = Int(Val(Trim(FrmVisio.PictureBoxGrandezza.Image.Width / 100))) * Int(Val(Trim(TextBoxLarghezza.Text)))
+                        ' The size is the percentage given of the image's, and Int drops the
+                        ' fraction. For example, a height of 850 at 50 gives 425.
+                        TrovaDimden = Int(FrmVisio.PictureBoxGrandezza.Image.Height * Int(Val(Trim(TextBoxAltezza.Text))) / 100)
+                        TrovaDimlar = Int(FrmVisio.PictureBoxGrandezza.Image.Width * Int(Val(Trim(TextBoxLarghezza.Text))) / 100)
                     Else
                         ' The size typed in pixels.
                         TrovaDimden = Int(Val(Trim(TextBoxAltezza.Text)))

@@ -108,10 +108,12 @@ Public Class FrmMuovi
     End Sub
 
     ''' <summary>
-    ''' Moves the file at the NUDPOS position, counted from 1, to the end, whatever is selected.
+    ''' Moves the file at the NUDPOS position, counted from 1, to the end, whatever is selected. An
+    ''' empty list has no file to move.
     ''' </summary>
     Private Sub ButtonBottom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBottom.Click
         Dim TmpStr As String
+        If FrmPrincipale.ListBoxFiles.Items.Count = 0 Then Exit Sub
         TmpStr = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value) - 1)
         FrmPrincipale.ListBoxFiles.Items.RemoveAt(Val(NUDPOS.Value) - 1)
         FrmPrincipale.ListBoxFiles.Items.Add(TmpStr)

@@ -40,8 +40,10 @@ Partial Public Class FrmPrincipale
                     Next
                 End If
             Catch ex As Exception
-                ' A search error stops the search silently. Files already found stay in the list.
+                ' A search error stops the search with a message. Files already found stay in the
+                ' list.
                 System.Windows.Forms.Cursor.Current = Cursors.Default
+                MsgBox("Error in the search of the files. [12]  " & ex.Message)
             End Try
             System.Windows.Forms.Cursor.Current = Cursors.Default
         Else
@@ -69,6 +71,7 @@ Partial Public Class FrmPrincipale
                 End If
             Catch ex As Exception
                 System.Windows.Forms.Cursor.Current = Cursors.Default
+                MsgBox("Error in the search of the files. [12]  " & ex.Message)
             End Try
         End If
 
@@ -166,7 +169,7 @@ Partial Public Class FrmPrincipale
 
         Dim Numero = OFD.FileNames.Count
         Try
-            For i = 0 To Numero
+            For i = 0 To Numero - 1
 
                 If i = 0 Then
                     ListBoxFiles.Items.Add(OFD.FileNames.First)
@@ -191,12 +194,12 @@ Partial Public Class FrmPrincipale
         Dim valore As String
         ' Only the file name, after the last "/" or "\", is searched: a dot in a folder is not one.
         Limite = Math.Max(InStrRev(NomeDir, "/"), InStrRev(NomeDir, "\"))
-        For i = Limite + 1 To Lunghezza
+        For i = Lunghezza To Limite + 1 Step -1
             Simbolo = Mid(NomeDir, i, 1)
             If Simbolo = "." Then
-                ' The scan runs from the left, so the first dot in the file name decides, and the
+                ' The scan runs from the right, so the last dot in the file name decides, and the
                 ' result keeps its leading dot. For example, "a.jpg" gives ".jpg" and "a.b.png"
-                ' gives ".b.png". It returns "" when there is no dot.
+                ' gives ".png". It returns "" when there is no dot.
                 ' Mid counts from 1 and Substring from 0, so the dot is at i - 1.
                 valore = NomeDir.Substring(i - 1, Lunghezza - i + 1)
                 Return valore
@@ -207,7 +210,7 @@ Partial Public Class FrmPrincipale
 
     Private Sub OpenFIleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenFIleToolStripMenuItem.Click
         OFD.Multiselect = False
-        OFD.ShowDialog()
+        If OFD.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
         FileName = OFD.FileName
         Text = "Change Name : " + FileName
         ListBoxFiles.Items.Add(FileName)
@@ -364,8 +367,11 @@ Partial Public Class FrmPrincipale
             Exit Sub
         End If
 
-        ' Image.FromFile keeps the file open for as long as the image is in use.
+        ' Image.FromFile keeps the file open for as long as the image is in use, so the image shown
+        ' before is let go once the new one is in.
+        Dim Precedente As Image = FrmVisio.PictureBoxGrandezza.Image
         FrmVisio.PictureBoxGrandezza.Image = Image.FromFile(ListBoxFiles.Items(ListBoxFiles.SelectedIndex))
+        If Precedente IsNot Nothing Then Precedente.Dispose()
         FileNameVisio = ListBoxFiles.Items(ListBoxFiles.SelectedIndex)
         FrmVisio.ShowDialog()
 
@@ -390,7 +396,10 @@ Partial Public Class FrmPrincipale
             PanelVisio.Visible = True
 
             PictureBoxVisio.SizeMode = PictureBoxSizeMode.StretchImage
+            ' The image previewed before, and its file, are let go once the new one is in.
+            Dim Precedente As Image = PictureBoxVisio.Image
             PictureBoxVisio.Image = Image.FromFile(ListBoxFiles.Items(ListBoxFiles.SelectedIndex))
+            If Precedente IsNot Nothing Then Precedente.Dispose()
             ' Timer1 hides the preview panel again on its first tick.
             Timer1.Enabled = True
         End If
@@ -470,7 +479,7 @@ Partial Public Class FrmPrincipale
             Exit Sub
         End If
 
-        ' Any exception ends the run without a message. Files saved before the failure are not
+        ' Any exception ends the run with a message. Files saved before the failure are not
         ' removed here.
         Try
 
@@ -546,7 +555,7 @@ Partial Public Class FrmPrincipale
             End If
 
         Catch ex As Exception
-
+            MsgBox("An error occur during save file. [8]  " & ex.Message)
 
         End Try
     End Sub

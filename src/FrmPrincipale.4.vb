@@ -53,21 +53,13 @@ Partial Public Class FrmPrincipale
         Dim Cartella As Integer = Math.Max(InStrRev(NomenuovoDir, "/"), InStrRev(NomenuovoDir, "\"))
         NomenuovoDir = Mid(NomenuovoDir, 1, Cartella) & Mid(NomenuovoDir, Cartella + 1).ToLower
         Estensione = Estensione.ToLower
-        ' The check uses the name as passed, its file name lowercased, before its extension is swapped.
-        If IO.File.Exists(NomenuovoDir) Then
-
-            Dim q As VariantType = MsgBox("File name exists, you want to overwrite it. [6]", MsgBoxStyle.YesNo, "R")
-            ' MsgBox returns a MsgBoxResult; VariantType.Date has the value 7, the same as
-            ' MsgBoxResult.No, so this exits when the user answers No and any other answer
-            ' overwrites.
-            If q = VariantType.Date Then
-                Exit Sub
-            End If
-        End If
 
         PanelVisio.Visible = False
-        ' FromFile keeps the source file open until the image is disposed.
-        PictureBoxVisio.Image = System.Drawing.Bitmap.FromFile(NomeVecchioDir)
+        ' The source is read from a copy in memory, so its file is not held open and can be saved
+        ' over. The image held before is let go once the new one is in.
+        Dim Precedente As Image = PictureBoxVisio.Image
+        PictureBoxVisio.Image = System.Drawing.Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(NomeVecchioDir)))
+        If Precedente IsNot Nothing Then Precedente.Dispose()
 
         ' Any other value, including "100%", saves at the original size.
         If DimensineIMG = "50%" Then
@@ -113,6 +105,23 @@ Partial Public Class FrmPrincipale
         ' From here Estensione holds the target extension, and it alone picks the encoder below.
         Estensione = Trim(EstensioneFinale).ToLower
         NomenuovoDir = nuovonome & EstensioneFinale.ToLower
+        ' Only these five types are written, so no other name is listed as saved.
+        If Estensione <> ".jpg" And Estensione <> ".jpeg" And Estensione <> ".bmp" And Estensione <> ".gif" And Estensione <> ".png" Then
+            MsgBox("The type of image was not understood. [3]")
+            Exit Sub
+        End If
+        ' The check uses the final name, its file name lowercased, with the extension it is saved
+        ' with.
+        If IO.File.Exists(NomenuovoDir) Then
+
+            Dim q As VariantType = MsgBox("File name exists, you want to overwrite it. [6]", MsgBoxStyle.YesNo, "R")
+            ' MsgBox returns a MsgBoxResult; VariantType.Date has the value 7, the same as
+            ' MsgBoxResult.No, so this exits when the user answers No and any other answer
+            ' overwrites.
+            If q = VariantType.Date Then
+                Exit Sub
+            End If
+        End If
         Try
             If Estensione = ".jpg" Or Estensione = ".jpeg" Then
                 PictureBoxVisio.Image.Save(NomenuovoDir, Imaging.ImageFormat.Jpeg)
@@ -156,9 +165,10 @@ Partial Public Class FrmPrincipale
         ' Clearing the other list keeps a single list selected, which Stampa needs in order to
         ' know which image to print.
         ListBoxFiles.SelectedIndex = -1
-        ' Loads the selected result into the print picture box; the file stays open while the
-        ' image is held.
-        PictureBoxStampa.Image = System.Drawing.Bitmap.FromFile(ListBoxRisultati.Items(ListBoxRisultati.SelectedIndex))
+        ' Loads the selected result into the print picture box, from a copy in memory so that the
+        ' file is not held against rename or overwrite; the image held before is let go.
+        If PictureBoxStampa.Image IsNot Nothing Then PictureBoxStampa.Image.Dispose()
+        PictureBoxStampa.Image = System.Drawing.Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(ListBoxRisultati.Items(ListBoxRisultati.SelectedIndex))))
         RenameTSMI.Enabled = True
         ' Records which list feeds the print.
         Stampa_ = "immaginerisultati"
@@ -297,7 +307,7 @@ Partial Public Class FrmPrincipale
         DirectoryD = estrai_directory(OFD.FileName)
         Dim nfile As Integer = OFD.FileNames.Count
         Try
-            For i = 0 To (nfile)
+            For i = 0 To (nfile - 1)
                 If i = 0 Then
                     ListBoxFiles.Items.Add(OFD.FileNames.First)
                 Else
@@ -493,7 +503,7 @@ Partial Public Class FrmPrincipale
         ' Restores the "keep own extension" choice to match the ProprieTSMI check mark.
         EstensioneGenerale = "tutti"
         ProprieTSMI.Checked = True
-        SaveAs2.Enabled = True
+        SaveAs2.Enabled = False
         SaveAsToolStripMenuItem.Enabled = False
         PrintToolStripMenuItem2.Enabled = False
         PrintToolStripMenuItem1.Enabled = False
@@ -519,8 +529,8 @@ Partial Public Class FrmPrincipale
 
     ''' <summary>
     ''' Dadove 1 reads the source from ListBoxFiles and 2 from ListBoxRisultati; any other value
-    ''' shows a message and saves nothing. The matching list must have a selected item, since
-    ''' SelectedIndex is used directly.
+    ''' shows a message and saves nothing. With no item selected in the matching list, SelectedItem
+    ''' is Nothing, which the check below takes as an empty name, so nothing is saved either.
     ''' </summary>
     Private Sub Salva_con_Nome(Optional ByVal Dadove As Integer = 0)
         Dim SalvaOfile As String
@@ -532,9 +542,9 @@ Partial Public Class FrmPrincipale
         ProprieTSMI.Checked = True
 
         If Dadove = 1 Then
-            NomevecchioFile = ListBoxFiles.Items(ListBoxFiles.SelectedIndex)
+            NomevecchioFile = ListBoxFiles.SelectedItem
         ElseIf Dadove = 2 Then
-            NomevecchioFile = ListBoxRisultati.Items(ListBoxRisultati.SelectedIndex)
+            NomevecchioFile = ListBoxRisultati.SelectedItem
         Else
             Dim w As VariantType = MsgBox("It was not clear where the request came from. [22]")
             Exit Sub

@@ -94,7 +94,10 @@ Partial Public Class FrmPrincipale
                     provestensione = FrmSaveAS.Estensione
                 End If
                 percorso = Trim(ListBoxFiles.Items(numeroFOR))
+                ' The image saved before is let go once the next one is in.
+                Dim Precedente As Image = FrmVisio.PictureBoxGrandezza.Image
                 FrmVisio.PictureBoxGrandezza.Image = Image.FromFile(percorso)
+                If Precedente IsNot Nothing Then Precedente.Dispose()
 
                 ' Int drops the fraction. An image 1023 wide and 767 tall becomes 511 by 383 at
                 ' 50%, and 255 by 191 at 25%.
@@ -324,24 +327,27 @@ Partial Public Class FrmPrincipale
         ppvw.Document = pd
         ppvw.WindowState = FormWindowState.Maximized
         ppvw.ShowDialog()
+        ppvw.Dispose()
+        pd.Dispose()
     End Sub
     ''' <summary>
     ''' Stampa_ picks which list to read, and the callers make sure that list has a selection. The
-    ''' image is drawn at its own pixel size, 10 units from the top-left, and always on a single
-    ''' page.
+    ''' image is loaded once into PictureBoxStampa, the one held before being let go, and drawn at
+    ''' its own pixel size, 10 units from the top-left, and always on a single page.
     ''' </summary>
     Private Sub pd_PrintPagePicture(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
 
+        If PictureBoxStampa.Image IsNot Nothing Then PictureBoxStampa.Image.Dispose()
         If Stampa_ = "immaginefiles" Then
             PictureBoxStampa.Image = System.Drawing.Image.FromFile(ListBoxFiles.Items(ListBoxFiles.SelectedIndex))
 
-            ev.Graphics.DrawImage(System.Drawing.Image.FromFile(ListBoxFiles.Items(ListBoxFiles.SelectedIndex)), 10, 10, PictureBoxStampa.Image.Width, PictureBoxStampa.Image.Height)
+            ev.Graphics.DrawImage(PictureBoxStampa.Image, 10, 10, PictureBoxStampa.Image.Width, PictureBoxStampa.Image.Height)
         End If
         If Stampa_ = "immaginerisultati" Then
 
             PictureBoxStampa.Image = System.Drawing.Image.FromFile(ListBoxRisultati.Items(ListBoxRisultati.SelectedIndex))
 
-            ev.Graphics.DrawImage(System.Drawing.Image.FromFile(ListBoxRisultati.Items(ListBoxRisultati.SelectedIndex)), 10, 10, PictureBoxStampa.Image.Width, PictureBoxStampa.Image.Height)
+            ev.Graphics.DrawImage(PictureBoxStampa.Image, 10, 10, PictureBoxStampa.Image.Width, PictureBoxStampa.Image.Height)
         End If
 
         ev.HasMorePages = False

@@ -20,14 +20,14 @@ Public Class FrmSaveAS
             ButtonForward.Text = "&OK"
         End If
 
-        ' A negative number fails both checks, so no name part is stored.
-        If Trim(Me.TextBoxPre.Text) <> "" And Val(Trim(Me.TextBoxNumber.Text)) > -1 And Trim(Me.TextBoxPost.Text) = "" Then
+        ' A negative number, or one above the Integer range, fails both checks, so no name part is
+        ' stored.
+        If Trim(Me.TextBoxPre.Text) <> "" And Val(Trim(Me.TextBoxNumber.Text)) > -1 And Val(Trim(Me.TextBoxNumber.Text)) <= Integer.MaxValue And Trim(Me.TextBoxPost.Text) = "" Then
             FrmPrincipale.InizioNome = Trim(Me.TextBoxPre.Text)
             FrmPrincipale.FineNome = ""
 
             ' Val reads only leading digits and gives 0 for blank or non-numeric text, so "12abc"
-            ' becomes 12. CInt rounds half to even ("2.5" gives 2) and throws above the Integer
-            ' range.
+            ' becomes 12. CInt rounds half to even ("2.5" gives 2).
             FrmPrincipale.Numero = CInt(Val(Trim(Me.TextBoxNumber.Text)))
             ' Close does not leave this handler, so the checks and the extension choice below
             ' still run.
@@ -36,7 +36,7 @@ Public Class FrmSaveAS
 
         End If
 
-        If Trim(Me.TextBoxPre.Text) <> "" And Val(Trim(Me.TextBoxNumber.Text)) > -1 And Trim(Me.TextBoxPost.Text) <> "" Then
+        If Trim(Me.TextBoxPre.Text) <> "" And Val(Trim(Me.TextBoxNumber.Text)) > -1 And Val(Trim(Me.TextBoxNumber.Text)) <= Integer.MaxValue And Trim(Me.TextBoxPost.Text) <> "" Then
             FrmPrincipale.InizioNome = Trim(Me.TextBoxPre.Text)
 
             FrmPrincipale.Numero = CInt(Val(Trim(Me.TextBoxNumber.Text)))

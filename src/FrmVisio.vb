@@ -127,7 +127,8 @@ Public Class FrmVisio
         pd.Document = prtdoc
         pd.WindowState = FormWindowState.Maximized
         pd.ShowDialog()
-
+        pd.Dispose()
+        prtdoc.Dispose()
     End Sub
     Private Sub pd_PrintPagePicture(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
         Try

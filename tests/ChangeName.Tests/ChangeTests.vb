@@ -2,7 +2,8 @@ Imports ChangeName
 
 ''' <summary>Change (button "Cange") and Save as: names, sizes and formats of the saved images.</summary>
 Public Class ChangeTests
-    Private Const Five = "a.jpg b.png c.bmp d.gif e.jpeg"
+    ' A dot in a file name, as in b.v2.png, does not start its extension.
+    Private Const Five = "a.jpg b.v2.png c.bmp d.gif e.jpeg"
 
     <TearDown>
     Public Sub CheckWindows()
@@ -52,10 +53,19 @@ Public Class ChangeTests
     <TestCase("FIG", "", "fig7.jpg fig8.png")>
     <TestCase("name", "photo 7", "photo7.jpg photo8.png")>
     <TestCase("prefix", "pre 7 post", "pre7post.jpg pre8post.png")>
+    <TestCase("CUstom with no pattern chosen", "", "img7.jpg img8.png")>
     Public Sub Change_NamesTheFilesByTheChosenPattern(pattern As String, custom As String, expected As String)
         Dim out = "", f = Listed("a.jpg b.png", out)
         f.TextBoxNumeroDefault.Text = "7"
         If pattern = "FIG" Then f.RBfig.Checked = True
+        If pattern.StartsWith("CUstom") Then
+            ' OK with no panel chosen leaves the naming as it was; EXit then closes.
+            Answer(Sub(d)
+                       Click(d, "OK")
+                       Click(d, "EXit")
+                   End Sub)
+            f.Button1.PerformClick()
+        End If
         If custom <> "" Then
             ' A postfix given before does not reach a name given without one.
             Answer(CustomName("old 1 _s"), CustomName(custom))
@@ -96,20 +106,33 @@ Public Class ChangeTests
         f.JEPGTSMI.PerformClick()
         f.ButtonChange.PerformClick()
         Assert.That(Results(f), [Is].EqualTo({"img0.jpeg Jpeg 80x60", "img1.jpeg Jpeg 80x60"}))
+        ' Run again, each save asks first, as a file of its name in the new format is there.
+        Answer(Message("[6]", "No"), Message("[6]", "No"))
+        f.ButtonChange.PerformClick()
+        Assert.That(f.ListBoxRisultati.Items, [Is].Empty)
     End Sub
 
     <Test>
-    Public Sub Change_WithNoFilesOrNoOutputFolder_SaysSoAndWritesNothing()
+    Public Sub Change_WithNoFilesOrNoOutputFolderOrAnUnreadableFile_SaysSo()
         Dim f = Main()
         Answer(Message("[7]", "OK"))
         f.ButtonChange.PerformClick()
         Dim out = ""
-        f = Listed("a.png", out)
+        f = Listed("a.png b.png", out)
         f.OutputDirectory = ""
         Answer(Message("[9]", "OK"))
         f.ButtonChange.PerformClick()
         Assert.That(f.ListBoxRisultati.Items, [Is].Empty)
         Assert.That(IO.Directory.GetFiles(out), [Is].Empty)
+        ' An unreadable file stops the run with a message, after the files before it are saved.
+        f.OutputDirectory = out
+        IO.File.WriteAllText(CStr(f.ListBoxFiles.Items(1)), "not an image")
+        Answer(Message("[8]", "OK"))
+        f.ButtonChange.PerformClick()
+        Assert.That(Results(f), [Is].EqualTo({"img0.png Png 80x60"}))
+        ' The preview of the file saved still shows.
+        f.ListBoxFiles.SelectedIndex = 0
+        Assert.That(f.PanelVisio.Visible)
     End Sub
 
     <Test>
@@ -124,6 +147,11 @@ Public Class ChangeTests
         Answer(PickFiles(out & "/third.gif"))
         f.SaveAsToolStripMenuItem.PerformClick()
         Assert.That(Results(f), [Is].EqualTo({"copy.png Png 80x60", "again.bmp Bmp 80x60", "third.gif Gif 80x60"}))
+        ' A new Change leaves no result selected: nothing is saved.
+        f.ButtonChange.PerformClick()
+        Answer(PickFiles(out & "/fourth.png"), Message("[21]", "OK"))
+        f.SaveAsToolStripMenuItem.PerformClick()
+        Assert.That(IO.File.Exists(out & "/fourth.png"), [Is].False)
     End Sub
 
     ''' <summary>Renames the results of an IMG Change, or of a CUstom one, with FrmSaveAS, as Rename... does;

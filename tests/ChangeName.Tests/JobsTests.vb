@@ -82,7 +82,10 @@ Public Class JobsTests
     <Test>
     Public Sub PrintLists_PreviewsAndPrintsBothListsToAPdf()
         Dim f = Main()
-        f.ListBoxFiles.Items.Add("firstlistfile.png")
+        ' More rows than a page holds: the rest go on a second page.
+        For i = 1 To 100
+            f.ListBoxFiles.Items.Add("firstlistfile" & i & ".png")
+        Next
         f.ListBoxRisultati.Items.Add("secondlistfile.png")
         Dim pdfs = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         IO.Directory.CreateDirectory(pdfs)
@@ -90,6 +93,7 @@ Public Class JobsTests
         Dim preview As Form = Nothing
         Answer(Sub(d) Click(d, "PRewiev"), Sub(d)
                                               preview = d
+                                              PreviewPage(d, 1)
                                               d.Close()
                                           End Sub)
         f.PrinTListFilesToolStripMenuItem.PerformClick()
@@ -112,6 +116,8 @@ Public Class JobsTests
             Answer(Message("[10]", "Yes"))
             item.PerformClick()
             Assert.That(f.ListBoxFiles.Items.Count + f.ListBoxRisultati.Items.Count, [Is].EqualTo(0))
+            ' With no file left to save, Save as... in the first list's menu opens nothing.
+            f.SaveAs2.PerformClick()
             Assert.That(f.OutputDirectory, [Is].Empty)
         Next
     End Sub

@@ -73,6 +73,9 @@ Public Class ListTests
         Answer(PickFiles(dir & "/a.jpg"))
         f.OpenFIleToolStripMenuItem.PerformClick()
         Assert.That(Names(f, dir), [Is].EqualTo("a.jpg b.png"))
+        Answer(Sub(d) Click(d, "Cancel"))
+        f.OpenFIleToolStripMenuItem.PerformClick()
+        Assert.That(Names(f, dir), [Is].EqualTo("a.jpg b.png"))
     End Sub
 
     <TestCase("menu", ".Bmp", "c.bmp")>

@@ -47,14 +47,16 @@ Public Class OrderTests
     <TestCase("At the Number in the list", 4, "abdce")>
     <TestCase("TOP", 2, "bacde")>
     <TestCase("BOTTOM", 2, "acdeb")>
+    <TestCase("BOTTOM of an empty list", 0, "")>
     Public Sub MoveDialog_PutsTheFileAtThePlaceAsked(choice As String, number As Integer, expected As String)
         Dim f = Five()
+        If choice.EndsWith("empty list") Then f.ListBoxFiles.Items.Clear()
         Answer(Sub(d)
                    Dim m = CType(d, FrmMuovi)
-                   If choice = "TOP" Or choice = "BOTTOM" Then
+                   If choice.StartsWith("TOP") Or choice.StartsWith("BOTTOM") Then
                        m.CheckBoxPOS.Checked = True
                        m.NUDPOS.Value = number
-                       Click(m, choice)
+                       Click(m, choice.Split(" "c)(0))
                        Click(m, "Cancel")
                    Else
                        Find(Of RadioButton)(m, choice).Checked = True

@@ -74,6 +74,8 @@ Module Ui
         If Watch Is Nothing Then
             Watch = New Timer With {.Interval = 100}
             Watch.Start()
+            ' An exception in a window's event, which ends the program, fails the test.
+            AddHandler System.Windows.Forms.Application.ThreadException, Sub(s, e) Faults.Add(e.Exception.ToString)
         End If
         For Each f In Application.OpenForms.Cast(Of Form).ToList
             f.Dispose()
@@ -193,11 +195,11 @@ Module Ui
         Return {"top left", "top right", "bottom left", "bottom right"}(Array.FindIndex({b.GetPixel(0, 0), b.GetPixel(w, 0), b.GetPixel(0, h), b.GetPixel(w, h)}, Function(c) c.B > 200 And c.R < 50))
     End Function
 
-    ''' <summary>The first page that a print preview window shows.</summary>
-    Function PreviewPage(preview As Form) As Bitmap
+    ''' <summary>A page that a print preview window shows, the first unless another is given.</summary>
+    Function PreviewPage(preview As Form, Optional page As Integer = 0) As Bitmap
         Dim control = CType(preview, PrintPreviewDialog).PrintPreviewControl
         Dim pages = CType(control.GetType.GetField("page_infos", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(control), Printing.PreviewPageInfo())
-        Return CType(pages(0).Image, Bitmap)
+        Return CType(pages(page).Image, Bitmap)
     End Function
 
     ''' <summary>The format a file really holds, and its size.</summary>

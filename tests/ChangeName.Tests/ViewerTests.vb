@@ -83,12 +83,14 @@ Public Class ViewerTests
     <TestCase("50%", "", "", True, "40x30")>
     <TestCase("Custom", "20", "30", False, "30x20")>
     <TestCase("Custom", "300", "", True, "400x300")>
+    <TestCase("Custom percent", "50", "25", False, "20x30")>
     Public Sub Dimension_ResizesTheShownImage(size As String, height As String, width As String, ratio As Boolean, expected As String)
         Dim dir = Images("b.png"), shown = "", typedWidth = ""
         Viewed(dir & "/b.png", Sub(v)
                                    Answer(Sub(d)
                                               Dim dd = CType(d, FrmDimensione)
-                                              Find(Of RadioButton)(dd, size).Checked = True
+                                              Find(Of RadioButton)(dd, size.Split(" "c)(0)).Checked = True
+                                              dd.CheckBoxPixel.Checked = Not size.EndsWith("percent")
                                               dd.CheckBoxASPratio.Checked = ratio
                                               If height <> "" Then dd.TextBoxAltezza.Text = height
                                               If width <> "" Then dd.TextBoxLarghezza.Text = width

@@ -216,7 +216,7 @@ Partial Public Class FrmPrincipale
         ListBoxFiles.Items.Add(FileName)
         DirectoryD = estrai_directory(OFD.FileName)
     End Sub
-    Private Sub SAveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Estensionmnu1.Click
+    Private Sub Estensionmnu1_Click(sender As Object, e As EventArgs) Handles Estensionmnu1.Click
 
     End Sub
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click

@@ -519,7 +519,7 @@ Partial Public Class FrmPrincipale
     ''' Saves the item selected in ListBoxFiles in the format given by the chosen file name. The
     ''' format choice is kept and restored because Salva_Immagine overwrites EstensioneGenerale.
     ''' </summary>
-    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAs2.Click
+    Private Sub SaveAs2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAs2.Click
         Dim Stringa As String
         Stringa = EstensioneGenerale
         EstensioneGenerale = "saveas"

@@ -254,7 +254,7 @@ Partial Public Class FrmPrincipale
         Directory1.Checked = False
     End Sub
 
-    Private Sub Directory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Directory1.Click
+    Private Sub Directory1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Directory1.Click
         Directory1.Checked = True
         AndSubDirectory.Checked = False
     End Sub
@@ -419,7 +419,7 @@ Partial Public Class FrmPrincipale
         Next
     End Sub
 
-    Private Sub SaveAsToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         ' EstensioneGenerale holds "saveas" only while Salva_con_Nome runs. It is restored only
         ' when that call returns normally.
         Dim EsatensioneDa As String = EstensioneGenerale

@@ -6,7 +6,7 @@ Public Class FrmSaveAS
         Me.Close()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonForward.Click
+    Private Sub ButtonForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonForward.Click
 
 
         If Trim(TextBoxPre.Text) = "" Then

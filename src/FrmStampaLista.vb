@@ -126,7 +126,7 @@ Public Class FrmStampaLista
         Stampate = 0
 
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             If NomeFont Is Nothing Then
                 printFont = New Font("Arial", 8)

@@ -29,7 +29,7 @@ Public Class FrmVisio
         FrmDimensione.ShowDialog()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles TSBsalva.Click
+    Private Sub TSBsalva_Click(sender As Object, e As EventArgs) Handles TSBsalva.Click
         Try
             ' A SelectedIndex of -1 throws here and ends in the catch message below.
             Dim file As String = FrmPrincipale.ListBoxFiles.Items(FrmPrincipale.ListBoxFiles.SelectedIndex)

@@ -11,7 +11,7 @@ Public Class FrmDimensione
     ''' the width, do not run the ratio check. Only the third change and later ones reach
     ''' Controlla_AL.
     ''' </summary>
-    Private Valore_ As Integer = 1
+    Private Modifiche_ As Integer = 1
 
     Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
         Close()
@@ -101,30 +101,30 @@ Public Class FrmDimensione
             ' Salva_Immagine reads these three fields for a free size.
             FrmPrincipale.altezza_immagine = Val(Trim(TextBoxAltezza.Text))
             FrmPrincipale.larghezza_immagine = Val(Trim(TextBoxLarghezza.Text))
-            FrmPrincipale.valore = CheckBoxASPratio.Checked
+            FrmPrincipale.proporzioni_immagine = CheckBoxASPratio.Checked
         End If
 
         If tipo = "visio" Then
             ' At 100% the image is left as it is.
             If RB100.Checked Then
             Else
-                Dim App1 As Image
-                Dim TrovaDimden As Integer
+                Dim Ridimensionata As Image
+                Dim TrovaDimalt As Integer
                 Dim TrovaDimlar As Integer
                 Dim Immagiprima As Image = FrmVisio.PictureBoxGrandezza.Image
                 If RB50.Checked Then
                     ' Int truncates, so a height of 801 becomes 400.
-                    TrovaDimden = Int(FrmVisio.PictureBoxGrandezza.Image.Height / 2)
+                    TrovaDimalt = Int(FrmVisio.PictureBoxGrandezza.Image.Height / 2)
                     TrovaDimlar = Int(FrmVisio.PictureBoxGrandezza.Image.Width / 2)
                 End If
                 If RB25.Checked Then
-                    TrovaDimden = Int(FrmVisio.PictureBoxGrandezza.Image.Height / 4)
+                    TrovaDimalt = Int(FrmVisio.PictureBoxGrandezza.Image.Height / 4)
                     TrovaDimlar = Int(FrmVisio.PictureBoxGrandezza.Image.Width / 4)
                 End If
 
                 If Not RBcustom.Checked Then
-                    App1 = FrmPrincipale.IngAC_IMMAGINE_RIDIMENSIONA(Immagiprima, TrovaDimlar, TrovaDimden)
-                    FrmVisio.PictureBoxGrandezza.Image = App1
+                    Ridimensionata = FrmPrincipale.IngAC_IMMAGINE_RIDIMENSIONA(Immagiprima, TrovaDimlar, TrovaDimalt)
+                    FrmVisio.PictureBoxGrandezza.Image = Ridimensionata
                 End If
                 If RBcustom.Checked Then
                     Immagiprima = FrmVisio.PictureBoxGrandezza.Image
@@ -132,19 +132,19 @@ Public Class FrmDimensione
                     If CheckBoxPixel.Checked = False Then
                         ' The size is the percentage given of the image's, and Int drops the
                         ' fraction. For example, a height of 850 at 50 gives 425.
-                        TrovaDimden = Int(FrmVisio.PictureBoxGrandezza.Image.Height * Int(Val(Trim(TextBoxAltezza.Text))) / 100)
+                        TrovaDimalt = Int(FrmVisio.PictureBoxGrandezza.Image.Height * Int(Val(Trim(TextBoxAltezza.Text))) / 100)
                         TrovaDimlar = Int(FrmVisio.PictureBoxGrandezza.Image.Width * Int(Val(Trim(TextBoxLarghezza.Text))) / 100)
                     Else
                         ' The size typed in pixels.
-                        TrovaDimden = Int(Val(Trim(TextBoxAltezza.Text)))
+                        TrovaDimalt = Int(Val(Trim(TextBoxAltezza.Text)))
                         TrovaDimlar = Int(Val(Trim(TextBoxLarghezza.Text)))
                     End If
                     If CheckBoxASPratio.Checked Then
-                        App1 = FrmPrincipale.IngAC_IMMAGINE_RIDIMENSIONA(Immagiprima, TrovaDimlar, TrovaDimden, True)
+                        Ridimensionata = FrmPrincipale.IngAC_IMMAGINE_RIDIMENSIONA(Immagiprima, TrovaDimlar, TrovaDimalt, True)
                     Else
-                        App1 = FrmPrincipale.IngAC_IMMAGINE_RIDIMENSIONA(Immagiprima, TrovaDimlar, TrovaDimden, False)
+                        Ridimensionata = FrmPrincipale.IngAC_IMMAGINE_RIDIMENSIONA(Immagiprima, TrovaDimlar, TrovaDimalt, False)
                     End If
-                    FrmVisio.PictureBoxGrandezza.Image = App1
+                    FrmVisio.PictureBoxGrandezza.Image = Ridimensionata
 
                 End If
             End If
@@ -191,8 +191,8 @@ Public Class FrmDimensione
         ' Counts those first two text changes. The counter is shared with
         ' TextBoxLarghezza_TextChanged, so the order in which Load fills the boxes does not
         ' matter.
-        If Valore_ < 3 Then
-            Valore_ += 1
+        If Modifiche_ < 3 Then
+            Modifiche_ += 1
         Else
             Altezza_ = CDec(Val(Trim(TextBoxAltezza.Text)))
             Controlla_AL(Altezza_)
@@ -200,8 +200,8 @@ Public Class FrmDimensione
     End Sub
 
     Private Sub TextBoxLarghezza_TextChanged(sender As Object, e As EventArgs) Handles TextBoxLarghezza.TextChanged
-        If Valore_ < 3 Then
-            Valore_ += 1
+        If Modifiche_ < 3 Then
+            Modifiche_ += 1
         Else
             Larghezza_ = CDec(Val(Trim(TextBoxLarghezza.Text)))
             Controlla_AL(, Larghezza_)

@@ -85,18 +85,17 @@ Partial Public Class FrmPrincipale
         End If
         DirectoryD = FBD.SelectedPath
         Text = "Change Name : " + DirectoryD
-        Dim TipoFile As String = ""
+        Dim TipoRicerca As String = ""
 
-        ' Later checks overwrite earlier ones, so the last checked item here wins. This local
-        ' TipoFile hides the field that OpenFilesToolStripMenuItem_Click reads.
-        If AllToolStripMenuItem.Checked Then TipoFile = "tutti"
+        ' Later checks overwrite earlier ones, so the last checked item here wins.
+        If AllToolStripMenuItem.Checked Then TipoRicerca = "tutti"
 
-        If BmpToolStripMenuItem.Checked Then TipoFile = "*.bmp"
-        If GifToolStripMenuItem.Checked Then TipoFile = "*.gif"
-        If JpgToolStripMenuItem.Checked Then TipoFile = "*.jpg"
-        If JepgToolStripMenuItem.Checked Then TipoFile = "*.jpeg"
-        If PngToolStripMenuItem.Checked Then TipoFile = "*.png"
-        Elenca_Immagini(DirectoryD, TipoFile)
+        If BmpToolStripMenuItem.Checked Then TipoRicerca = "*.bmp"
+        If GifToolStripMenuItem.Checked Then TipoRicerca = "*.gif"
+        If JpgToolStripMenuItem.Checked Then TipoRicerca = "*.jpg"
+        If JepgToolStripMenuItem.Checked Then TipoRicerca = "*.jpeg"
+        If PngToolStripMenuItem.Checked Then TipoRicerca = "*.png"
+        Elenca_Immagini(DirectoryD, TipoRicerca)
     End Sub
     Public Shared Function GetCurrentDirectory() As String
         Try
@@ -167,9 +166,9 @@ Partial Public Class FrmPrincipale
         DirectoryD = estrai_directory(OFD.FileName)
         Dim i As Integer
 
-        Dim Numero = OFD.FileNames.Count
+        Dim nfile As Integer = OFD.FileNames.Count
         Try
-            For i = 0 To Numero - 1
+            For i = 0 To nfile - 1
 
                 If i = 0 Then
                     ListBoxFiles.Items.Add(OFD.FileNames.First)

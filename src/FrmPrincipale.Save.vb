@@ -77,7 +77,7 @@ Partial Public Class FrmPrincipale
             If FrmDimensione.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
             End If
-            immagineRidimensionata = IngAC_IMMAGINE_RIDIMENSIONA(PictureBoxVisio.Image, Int(larghezza_immagine), Int(altezza_immagine), valore)
+            immagineRidimensionata = IngAC_IMMAGINE_RIDIMENSIONA(PictureBoxVisio.Image, Int(larghezza_immagine), Int(altezza_immagine), proporzioni_immagine)
             PictureBoxVisio.Image = immagineRidimensionata
         End If
 
@@ -520,11 +520,11 @@ Partial Public Class FrmPrincipale
     ''' format choice is kept and restored because Salva_Immagine overwrites EstensioneGenerale.
     ''' </summary>
     Private Sub SaveAs2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAs2.Click
-        Dim Stringa As String
-        Stringa = EstensioneGenerale
+        Dim EstensioneDa As String
+        EstensioneDa = EstensioneGenerale
         EstensioneGenerale = "saveas"
         Salva_con_Nome(1)
-        EstensioneGenerale = Stringa
+        EstensioneGenerale = EstensioneDa
     End Sub
 
     ''' <summary>
@@ -574,10 +574,10 @@ Partial Public Class FrmPrincipale
 
     Private Sub SaveAsTSMI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsTSMI.Click
         ' As in the context menus, the chosen name's extension gives the format.
-        Dim Stringa As String = EstensioneGenerale
+        Dim EstensioneDa As String = EstensioneGenerale
         EstensioneGenerale = "saveas"
         Salva_con_Nome(SaveAS)
-        EstensioneGenerale = Stringa
+        EstensioneGenerale = EstensioneDa
       
     End Sub
 

@@ -378,7 +378,7 @@ Partial Public Class FrmPrincipale
     End Sub
 
     Private Sub RenameTSMI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenameTSMI.Click
-        Dim EstensioneGenerale2, OriginalFileName, DirectoryD As String
+        Dim EstensioneGenerale2, OriginalFileName, Cartella As String
 
         Dim NumeroElementi As Integer
         FrmSaveAS.ButtonForward.Text = "&OK"
@@ -391,11 +391,11 @@ Partial Public Class FrmPrincipale
             ' and Salva_Immagine lists its new name at the end, so the order stays the same.
             OriginalFileName = ListBoxRisultati.Items(0)
             EstensioneGenerale2 = estrai_estensione(OriginalFileName)
-            DirectoryD = estrai_directory(OriginalFileName)
+            Cartella = estrai_directory(OriginalFileName)
             Dim NewName As String
             Try
                 ' Each file gets its own number, counting up from the one given.
-                NewName = Trim(DirectoryD) + Trim(InizioNome) + Trim(Str(Numero + count)) + Trim(FineNome) + Trim(EstensioneGenerale2)
+                NewName = Trim(Cartella) + Trim(InizioNome) + Trim(Str(Numero + count)) + Trim(FineNome) + Trim(EstensioneGenerale2)
                 If NewName = "" Then MsgBox("The file was not renamed. [32]") : Exit For
                 ' The new file is written before the old one is deleted. Salva_Immagine lists the new
                 ' name unless it stops before saving (overwrite answered No): then the old file stays
@@ -422,10 +422,10 @@ Partial Public Class FrmPrincipale
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         ' EstensioneGenerale holds "saveas" only while Salva_con_Nome runs. It is restored only
         ' when that call returns normally.
-        Dim EsatensioneDa As String = EstensioneGenerale
+        Dim EstensioneDa As String = EstensioneGenerale
         EstensioneGenerale = "saveas"
         Salva_con_Nome(2)
-        EstensioneGenerale = EsatensioneDa
+        EstensioneGenerale = EstensioneDa
     End Sub
 
     Private Sub AllFileDimensionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllFileDimensionToolStripMenuItem.Click

@@ -72,7 +72,7 @@ Partial Public Class FrmPrincipale
     ''' </summary>
     Public altezza_immagine As Integer
     Public larghezza_immagine As Integer
-    Public valore As Boolean = True
+    Public proporzioni_immagine As Boolean = True
     Public ESTdaDentro As String = ""
     ''' <summary>
     ''' SaveAS starts at 0, like Numero.

@@ -121,14 +121,14 @@ Public Class FrmVisio
     End Sub
     Private Sub StampaImmaginePicture()
 
-        Dim prtdoc As New PrintDocument
-        AddHandler prtdoc.PrintPage, AddressOf pd_PrintPagePicture
-        Dim pd As New PrintPreviewDialog
-        pd.Document = prtdoc
-        pd.WindowState = FormWindowState.Maximized
-        pd.ShowDialog()
+        Dim pd As New PrintDocument
+        AddHandler pd.PrintPage, AddressOf pd_PrintPagePicture
+        Dim ppvw As New PrintPreviewDialog
+        ppvw.Document = pd
+        ppvw.WindowState = FormWindowState.Maximized
+        ppvw.ShowDialog()
+        ppvw.Dispose()
         pd.Dispose()
-        prtdoc.Dispose()
     End Sub
     Private Sub pd_PrintPagePicture(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
         Try

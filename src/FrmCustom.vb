@@ -38,7 +38,7 @@ Public Class FrmCustom
                 MsgBox("The file name is empty or null.  [3]")
                 Exit Sub
             End If
-            FrmPrincipale.InizioNome = CStr(Trim(TextBoxNome1.Text))
+            FrmPrincipale.InizioNome = Trim(TextBoxNome1.Text)
             FrmPrincipale.FineNome = ""
             ' Val reads only leading digits, so "12abc" gives 12 and "abc" gives 0, which passes
             ' the check. CInt rounds "2.5" to 2; the check keeps the value inside Int32.
@@ -52,8 +52,8 @@ Public Class FrmCustom
                 MsgBox("One of the data to be entered is empty or null.  [4]")
                 Exit Sub
             End If
-            FrmPrincipale.InizioNome = CStr(Trim(TextBoxPrefix.Text))
-            FrmPrincipale.FineNome = CStr(Trim(TextBoxPostfix.Text))
+            FrmPrincipale.InizioNome = Trim(TextBoxPrefix.Text)
+            FrmPrincipale.FineNome = Trim(TextBoxPostfix.Text)
             FrmPrincipale.Numero = CInt(Val(Trim(TextBoxStartNumber.Text)))
             FrmPrincipale.TextBoxRis.Text = FrmPrincipale.InizioNome + Trim(Str(FrmPrincipale.Numero)) + FrmPrincipale.FineNome
         Else

@@ -62,7 +62,7 @@ Public Class FrmDimensione
     ''' height that comes out as 0 makes New Bitmap throw.
     ''' </summary>
     Function IngAC_IMMAGINE_RIDIMENSIONA(ByVal Immagine As Bitmap, ByVal N_Dim_X As Integer, ByVal N_Dim_Y As Integer, Optional ByVal preserveAspectRatio As Boolean = True) As Bitmap
-        Dim Immaginefinale, Immagine2 As Image
+        Dim Immagine2 As Image
 
         If preserveAspectRatio Then
             Dim Larg% = Immagine.Width
@@ -88,8 +88,7 @@ Public Class FrmDimensione
             g.DrawImage(Immagine, 0, 0, N_Dim_X, N_Dim_Y)
         End Using
         Immagine.Dispose()
-        Immaginefinale = Immagine2
-        Return Immaginefinale
+        Return Immagine2
     End Function
 
     Private Sub ButtonfORWARD_Click(sender As Object, e As EventArgs) Handles ButtonfORWARD.Click

@@ -5,10 +5,10 @@ Public Class FrmMuovi
         FrmPrincipale.PictureBoxMOVE.BorderStyle = BorderStyle.None
         FrmPrincipale.PictureBoxSU.BorderStyle = BorderStyle.None
         FrmPrincipale.PictureBoxGIU.BorderStyle = BorderStyle.None
-        ' An Integer compares equal to Nothing only when it is 0. So the ranges are set only for a
-        ' non-empty list. Otherwise the controls keep the NumericUpDown defaults.
+        ' The ranges are set only for a non-empty list. Otherwise the controls keep the
+        ' NumericUpDown defaults.
         Dim ncount As Integer = FrmPrincipale.ListBoxFiles.Items.Count
-        If ncount <> Nothing Then
+        If ncount <> 0 Then
             NUDPOS.Minimum = 1
             NUDPOS.Maximum = ncount
             NumericUpDown1.Minimum = 1
@@ -49,7 +49,7 @@ Public Class FrmMuovi
             If nIndex = -1 Or nIndex > FrmPrincipale.ListBoxFiles.Items.Count - 1 Then Exit Sub
             ' NumericUpDown1 counts from 1, the list's index from 0. The entry is removed before it
             ' is inserted, so it lands at the place given whether it moves up or down.
-            Dim nNewIndex As Integer = CInt(Val(NumericUpDown1.Value)) - 1
+            Dim nNewIndex As Integer = CInt(NumericUpDown1.Value) - 1
             FrmPrincipale.ListBoxFiles.Items.RemoveAt(nIndex)
             FrmPrincipale.ListBoxFiles.Items.Insert(nNewIndex, TmpStr)
 
@@ -97,8 +97,8 @@ Public Class FrmMuovi
         If FrmPrincipale.ListBoxFiles.SelectedIndex = -1 Then Exit Sub
 
         ' The file at the position given, counted from 1, moves to the first place.
-        Dim TmpStr As String = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value) - 1)
-        FrmPrincipale.ListBoxFiles.Items.RemoveAt(Val(NUDPOS.Value) - 1)
+        Dim TmpStr As String = FrmPrincipale.ListBoxFiles.Items(NUDPOS.Value - 1)
+        FrmPrincipale.ListBoxFiles.Items.RemoveAt(NUDPOS.Value - 1)
         FrmPrincipale.ListBoxFiles.Items.Insert(0, TmpStr)
 
     End Sub
@@ -114,8 +114,8 @@ Public Class FrmMuovi
     Private Sub ButtonBottom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBottom.Click
         Dim TmpStr As String
         If FrmPrincipale.ListBoxFiles.Items.Count = 0 Then Exit Sub
-        TmpStr = FrmPrincipale.ListBoxFiles.Items(Val(NUDPOS.Value) - 1)
-        FrmPrincipale.ListBoxFiles.Items.RemoveAt(Val(NUDPOS.Value) - 1)
+        TmpStr = FrmPrincipale.ListBoxFiles.Items(NUDPOS.Value - 1)
+        FrmPrincipale.ListBoxFiles.Items.RemoveAt(NUDPOS.Value - 1)
         FrmPrincipale.ListBoxFiles.Items.Add(TmpStr)
     End Sub
 

@@ -11,7 +11,6 @@ Partial Public Class FrmPrincipale
             Exit Sub
         End If
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-        Dim i As Integer = 0
         If AndSubDirectory.Checked Then
             Try
                 ' "tutti" means all five image types. Each extension is searched separately, so
@@ -99,8 +98,7 @@ Partial Public Class FrmPrincipale
     End Sub
     Public Shared Function GetCurrentDirectory() As String
         Try
-            Dim directory As String = System.IO.Directory.GetCurrentDirectory()
-            Return directory
+            Return System.IO.Directory.GetCurrentDirectory()
         Catch e As Exception
             ' On failure a fixed fallback path is returned instead of an exception, so callers
             ' always get a string.
@@ -485,8 +483,6 @@ Partial Public Class FrmPrincipale
             If Selezione_Custom Then
                 Dim NAmeFileIMG As String = ""
                 Dim Estensione As String = ""
-
-                Dim rigo As String = ""
                 ' Numero is lowered once here and raised again before each name, so the first file
                 ' gets the original value. With Numero at 5, three files become 5, 6 and 7.
                 Numero = Numero - 1
@@ -530,19 +526,17 @@ Partial Public Class FrmPrincipale
                 Dim NomeFileSenzaOutput As String = ""
                 Dim Estensione As String = ""
                 Dim NomeFIleCompleto As String = ""
-                Dim lunghezza As Integer
 
                 For I = 0 To ListBoxFiles.Items.Count - 1
-                    lunghezza = Len(ListBoxFiles.Items(I))
                     Estensione = Trim(estrai_estensione(ListBoxFiles.Items(I).ToLower))
                     If Estensione = ".jpeg" Then Estensione = ".Jpg"
                     ' With TextBoxNumeroDefault at 10, the files are numbered 10, 11, 12 in list
                     ' order.
                     ContatoreGeneral = ContatoreGeneral + 1
                     If RBfig.Checked Then
-                        NomeFileSenzaOutput = "/" + RBfig.Text + Trim(Str(Val(ContatoreGeneral)))
+                        NomeFileSenzaOutput = "/" + RBfig.Text + Trim(Str(ContatoreGeneral))
                     Else
-                        NomeFileSenzaOutput = "/" + RBimg.Text + Trim(Str(Val(ContatoreGeneral)))
+                        NomeFileSenzaOutput = "/" + RBimg.Text + Trim(Str(ContatoreGeneral))
                     End If
                     If Trim(NomeFileSenzaOutput) = "" Then
                         MsgBox("The file name is empty or null.  [4]") : Exit Sub

@@ -27,17 +27,16 @@ Partial Public Class FrmPrincipale
             End If
 
             ' Both sizes must be at least 1, because Bitmap rejects a zero width or height.
-            Dim newImage As Image = New Bitmap(N_Dim_X, N_Dim_Y)
+            Dim newImage As New Bitmap(N_Dim_X, N_Dim_Y)
             Using g As Graphics = Graphics.FromImage(newImage)
                 g.InterpolationMode = Drawing2D.InterpolationMode.Bicubic
                 g.DrawImage(Immagine, 0, 0, N_Dim_X, N_Dim_Y)
             End Using
             ' The caller's bitmap is disposed here, so the caller must not draw or save it after
-            ' this call; Salva_Immagine replaces the picture box image on the very next line.
+            ' this call; Salva_Immagine puts the result in the picture box at once.
             Immagine.Dispose()
 
-            ' newImage was created as a Bitmap, so this cast always succeeds.
-            Return CType(newImage, Bitmap)
+            Return newImage
 
         End Function
 
@@ -45,8 +44,6 @@ Partial Public Class FrmPrincipale
         Dim lunghezza As Integer
         Dim Estensioneold As Integer
         Dim nuovonome As String
-
-        Dim immagineRidimensionata As Drawing.Image
 
 
         ' Only the file name is lowercased: on Linux a folder's name keeps its case.
@@ -65,11 +62,9 @@ Partial Public Class FrmPrincipale
         If DimensineIMG = "50%" Then
             ' "/" yields a Double and Int floors it. Example: 1024x768 becomes 512x384, and an odd
             ' width of 801 becomes 400.
-            immagineRidimensionata = IngAC_IMMAGINE_RIDIMENSIONA(PictureBoxVisio.Image, Int((PictureBoxVisio.Image.Width / 2)), Int((PictureBoxVisio.Image.Height / 2)))
-            PictureBoxVisio.Image = immagineRidimensionata
+            PictureBoxVisio.Image = IngAC_IMMAGINE_RIDIMENSIONA(PictureBoxVisio.Image, Int((PictureBoxVisio.Image.Width / 2)), Int((PictureBoxVisio.Image.Height / 2)))
         ElseIf DimensineIMG = "25%" Then
-            immagineRidimensionata = IngAC_IMMAGINE_RIDIMENSIONA(PictureBoxVisio.Image, Int((PictureBoxVisio.Image.Width / 4)), Int((PictureBoxVisio.Image.Height / 4)))
-            PictureBoxVisio.Image = immagineRidimensionata
+            PictureBoxVisio.Image = IngAC_IMMAGINE_RIDIMENSIONA(PictureBoxVisio.Image, Int((PictureBoxVisio.Image.Width / 4)), Int((PictureBoxVisio.Image.Height / 4)))
         ElseIf DimensineIMG = "free" Then
             ' Width, height and the aspect flag come from the public fields that this dialog
             ' fills; Cancel abandons this save before anything is written.
@@ -77,8 +72,7 @@ Partial Public Class FrmPrincipale
             If FrmDimensione.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
             End If
-            immagineRidimensionata = IngAC_IMMAGINE_RIDIMENSIONA(PictureBoxVisio.Image, Int(larghezza_immagine), Int(altezza_immagine), proporzioni_immagine)
-            PictureBoxVisio.Image = immagineRidimensionata
+            PictureBoxVisio.Image = IngAC_IMMAGINE_RIDIMENSIONA(PictureBoxVisio.Image, larghezza_immagine, altezza_immagine, proporzioni_immagine)
         End If
 
 
@@ -114,11 +108,8 @@ Partial Public Class FrmPrincipale
         ' with.
         If IO.File.Exists(NomenuovoDir) Then
 
-            Dim q As VariantType = MsgBox("File name exists, you want to overwrite it. [6]", MsgBoxStyle.YesNo, "R")
-            ' MsgBox returns a MsgBoxResult; VariantType.Date has the value 7, the same as
-            ' MsgBoxResult.No, so this exits when the user answers No and any other answer
-            ' overwrites.
-            If q = VariantType.Date Then
+            ' Only No keeps the file; any other answer overwrites it.
+            If MsgBox("File name exists, you want to overwrite it. [6]", MsgBoxStyle.YesNo, "R") = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
@@ -138,7 +129,7 @@ Partial Public Class FrmPrincipale
 
         Catch ex As Exception
             ' The error is only shown; the method goes on and still lists the name.
-            Dim w As VariantType = MsgBox("An error occur during save file. [5]  " & ex.Message)
+            MsgBox("An error occur during save file. [5]  " & ex.Message)
         End Try
 
 
@@ -293,7 +284,7 @@ Partial Public Class FrmPrincipale
         ElseIf TipoFile = "*.gif" Then
             OFD.Filter = "Immagine-Image|*.gif"
         Else
-            Dim w As VariantType = MsgBox("The type of image was not understood. [3]")
+            MsgBox("The type of image was not understood. [3]")
             Exit Sub
         End If
 
@@ -481,8 +472,7 @@ Partial Public Class FrmPrincipale
 
     'CANCELLA ELEMENTI DALLA LISTA
     Private Sub TSBreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBreset.Click
-        Dim w As MsgBoxResult = MsgBox("You want to delete the lists. [10]", MsgBoxStyle.YesNo)
-        If w = MsgBoxResult.No Then
+        If MsgBox("You want to delete the lists. [10]", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
         ListBoxFiles.Items.Clear()
@@ -517,11 +507,10 @@ Partial Public Class FrmPrincipale
 
     ''' <summary>
     ''' Saves the item selected in ListBoxFiles in the format given by the chosen file name. The
-    ''' format choice is kept and restored because Salva_Immagine overwrites EstensioneGenerale.
+    ''' format choice is kept and restored around the "saveas" that Salva_Immagine reads.
     ''' </summary>
     Private Sub SaveAs2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAs2.Click
-        Dim EstensioneDa As String
-        EstensioneDa = EstensioneGenerale
+        Dim EstensioneDa As String = EstensioneGenerale
         EstensioneGenerale = "saveas"
         Salva_con_Nome(1)
         EstensioneGenerale = EstensioneDa
@@ -546,7 +535,7 @@ Partial Public Class FrmPrincipale
         ElseIf Dadove = 2 Then
             NomevecchioFile = ListBoxRisultati.SelectedItem
         Else
-            Dim w As VariantType = MsgBox("It was not clear where the request came from. [22]")
+            MsgBox("It was not clear where the request came from. [22]")
             Exit Sub
         End If
 
@@ -556,16 +545,16 @@ Partial Public Class FrmPrincipale
 
         If Dadove = 1 Then
             If NomevecchioFile = "" Or SalvaOfile = "" Or estensione = "" Then
-                Dim w As VariantType = MsgBox("The file was not saved [20]")
+                MsgBox("The file was not saved [20]")
                 Exit Sub
             End If
         ElseIf Dadove = 2 Then
             If NomevecchioFile = "" Or SalvaOfile = "" Or estensione = "" Then
-                Dim w As VariantType = MsgBox("The file was not saved [21]")
+                MsgBox("The file was not saved [21]")
                 Exit Sub
             End If
         Else
-            Dim w As VariantType = MsgBox("It is not clear where the command comes from. [23]")
+            MsgBox("It is not clear where the command comes from. [23]")
             Exit Sub
         End If
         Me.Text = "Save File Whith name : " & SFD1.FileName

@@ -12,13 +12,11 @@ Partial Public Class FrmPrincipale
     ''' </summary>
     Sub Wizard(Optional ByVal Tipo As String = "files")
         If FromImageToolStripMenuItem.Checked Then
-            Dim provestensione, Estensione As String
-            Estensione = ""
+            Dim provestensione As String
             Dim NFile As Integer
             Dim numeroFOR, NumeroFiles As Integer
             Dim NumeroFiles2 As Integer
             Dim NomeuscitaSave As String
-            Dim outputdirectory2 As String = ""
             Dim percorso As String
             ListBoxFiles.Items.Clear()
             ListBoxRisultati.Items.Clear()
@@ -44,8 +42,7 @@ Partial Public Class FrmPrincipale
             OFD.FileName = "Immagine"
             OFD.Multiselect = True
             If OFD.ShowDialog = DialogResult.Cancel Then Exit Sub
-            ' Extension and directory come from the first selected file only.
-            Estensione = estrai_estensione(OFD.FileName)
+            ' The directory comes from the first selected file only.
             FileNameWizard = OFD.FileName
             DirectoryD = estrai_directory(OFD.FileName)
             NFile = OFD.FileNames.Count
@@ -108,8 +105,8 @@ Partial Public Class FrmPrincipale
                     altezza = Int(FrmVisio.PictureBoxGrandezza.Image.Height / 4)
                     larghezza = Int(FrmVisio.PictureBoxGrandezza.Image.Width / 4)
                 Else
-                    altezza = Int(FrmVisio.PictureBoxGrandezza.Image.Height)
-                    larghezza = Int(FrmVisio.PictureBoxGrandezza.Image.Width)
+                    altezza = FrmVisio.PictureBoxGrandezza.Image.Height
+                    larghezza = FrmVisio.PictureBoxGrandezza.Image.Width
                 End If
                 ' Width is passed before height. The resized image replaces the preview image, and
                 ' that image is what gets saved.

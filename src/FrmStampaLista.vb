@@ -66,7 +66,7 @@ Public Class FrmStampaLista
                 For i = 0 To FrmPrincipale.ListBoxFiles.Items.Count - 1
                     Riga += 1 : If Riga <= Stampate Then Continue For
                     If Riga > Stampate + 1 And sy + printFont.Height > ev.MarginBounds.Bottom Then Stampate = Riga - 1 : ev.HasMorePages = True : Exit Sub
-                    ev.Graphics.DrawString(FrmPrincipale.ListBoxFiles.Items(i).ToString, printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
+                    ev.Graphics.DrawString(FrmPrincipale.ListBoxFiles.Items(i).ToString, printFont, Brushes.Black, sx, sy, New StringFormat)
                     sy += printFont.Height
 
                 Next
@@ -76,7 +76,7 @@ Public Class FrmStampaLista
                 For i = 0 To FrmPrincipale.ListBoxRisultati.Items.Count - 1
                     Riga += 1 : If Riga <= Stampate Then Continue For
                     If Riga > Stampate + 1 And sy + printFont.Height > ev.MarginBounds.Bottom Then Stampate = Riga - 1 : ev.HasMorePages = True : Exit Sub
-                    ev.Graphics.DrawString(FrmPrincipale.ListBoxRisultati.Items(i).ToString, printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
+                    ev.Graphics.DrawString(FrmPrincipale.ListBoxRisultati.Items(i).ToString, printFont, Brushes.Black, sx, sy, New StringFormat)
                     sy += printFont.Height
 
                 Next
@@ -86,8 +86,8 @@ Public Class FrmStampaLista
                 ' Heading and underline are drawn at the same point, so the rule overprints the
                 ' text. The heading is on the first page only.
                 If Stampate = 0 Then
-                    ev.Graphics.DrawString("First List :                               ", printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
-                    ev.Graphics.DrawString("_____________________________________________", printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
+                    ev.Graphics.DrawString("First List :                               ", printFont, Brushes.Black, sx, sy, New StringFormat)
+                    ev.Graphics.DrawString("_____________________________________________", printFont, Brushes.Black, sx, sy, New StringFormat)
                 End If
 
                 ' Items start at y 40, below the heading.
@@ -95,7 +95,7 @@ Public Class FrmStampaLista
                 For i = 0 To FrmPrincipale.ListBoxFiles.Items.Count - 1
                     Riga += 1 : If Riga <= Stampate Then Continue For
                     If Riga > Stampate + 1 And sy + printFont.Height > ev.MarginBounds.Bottom Then Stampate = Riga - 1 : ev.HasMorePages = True : Exit Sub
-                    ev.Graphics.DrawString(FrmPrincipale.ListBoxFiles.Items(i).ToString, printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
+                    ev.Graphics.DrawString(FrmPrincipale.ListBoxFiles.Items(i).ToString, printFont, Brushes.Black, sx, sy, New StringFormat)
                     sy += printFont.Height
 
                 Next
@@ -104,15 +104,15 @@ Public Class FrmStampaLista
                 ' row.
                 sx += 20 : sy += 20
                 If Riga >= Stampate Then
-                    ev.Graphics.DrawString("_____________________________________________", printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
-                    ev.Graphics.DrawString("Second List                                  ", printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
-                    ev.Graphics.DrawString("_____________________________________________", printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
+                    ev.Graphics.DrawString("_____________________________________________", printFont, Brushes.Black, sx, sy, New StringFormat)
+                    ev.Graphics.DrawString("Second List                                  ", printFont, Brushes.Black, sx, sy, New StringFormat)
+                    ev.Graphics.DrawString("_____________________________________________", printFont, Brushes.Black, sx, sy, New StringFormat)
                 End If
                 sx += 20 : sy += 40
                 For i = 0 To FrmPrincipale.ListBoxRisultati.Items.Count - 1
                     Riga += 1 : If Riga <= Stampate Then Continue For
                     If Riga > Stampate + 1 And sy + printFont.Height > ev.MarginBounds.Bottom Then Stampate = Riga - 1 : ev.HasMorePages = True : Exit Sub
-                    ev.Graphics.DrawString(FrmPrincipale.ListBoxRisultati.Items(i).ToString, printFont, Brushes.Black, sx, CSng(sy), New StringFormat)
+                    ev.Graphics.DrawString(FrmPrincipale.ListBoxRisultati.Items(i).ToString, printFont, Brushes.Black, sx, sy, New StringFormat)
                     sy += printFont.Height
 
                 Next

@@ -93,7 +93,7 @@ Public Class FrmVisio
     ''' image, once the image has been drawn on screen; a fresh copy has not.
     ''' </summary>
     Private Sub Gira(Tipo As RotateFlipType)
-        Dim Girata As Image = CType(PictureBoxGrandezza.Image.Clone(), Image)
+        Dim Girata As Image = PictureBoxGrandezza.Image.Clone()
         Girata.RotateFlip(Tipo)
         PictureBoxGrandezza.Image = Girata
     End Sub

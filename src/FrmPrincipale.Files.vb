@@ -135,8 +135,8 @@ Partial Public Class FrmPrincipale
     End Function
 
     Private Sub OpenFilesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenFilesToolStripMenuItem.Click
-        ' These strings must match exactly what the type menu handlers store in TipoFile,
-        ' including "*.jepg". Any other value ends with message [3].
+        ' These strings must match exactly what the type menu handlers store in TipoFile. Any
+        ' other value ends with message [3].
         If TipoFile = "tutti" Then
             OFD.Filter = "Immagine-Image(*.jpg)|*.jpg|Immagine-Image(*.jpeg)|*.jpeg|immagine-Image(*.bmp)|*.bmp|Immagine-Image(*.gif)|*.gif|Immagine-Image(*.png)|*.png|All Files(*.*)|*.*"
 
@@ -144,7 +144,7 @@ Partial Public Class FrmPrincipale
             OFD.Filter = "Immagine-Image|*.bmp"
         ElseIf TipoFile = "*.jpg" Then
             OFD.Filter = "Immagine-Image|*.jpg"
-        ElseIf TipoFile = "*.jepg" Then
+        ElseIf TipoFile = "*.jpeg" Then
             OFD.Filter = "Immagine-Image|*.jpeg"
         ElseIf TipoFile = "*.png" Then
             OFD.Filter = "Immagine-Image|*.png"
@@ -354,7 +354,7 @@ Partial Public Class FrmPrincipale
         PngToolStripMenuItem.Checked = False
         GifToolStripMenuItem.Checked = False
         AllToolStripMenuItem.Checked = False
-        TipoFile = "*.jepg"
+        TipoFile = "*.jpeg"
     End Sub
 
     Private Sub ListBoxFiles_DoubleClick(sender As Object, e As EventArgs) Handles ListBoxFiles.DoubleClick

@@ -81,7 +81,6 @@ Partial Public Class FrmPrincipale
         ' field keeps the marker for the next file.
         Dim EstensioneFinale As String = EstensioneGenerale
         Do
-10:
             If EstensioneFinale = "saveas" Then
                 EstensioneFinale = estrai_estensione(NomenuovoDir)
             ElseIf EstensioneFinale = "tutti" Then
@@ -277,7 +276,7 @@ Partial Public Class FrmPrincipale
             OFD.Filter = "Immagine-Image|*.bmp"
         ElseIf TipoFile = "*.jpg" Then
             OFD.Filter = "Immagine-Image|*.jpg"
-        ElseIf TipoFile = "*.jepg" Then
+        ElseIf TipoFile = "*.jpeg" Then
             OFD.Filter = "Immagine-Image|*.jpeg"
         ElseIf TipoFile = "*.png" Then
             OFD.Filter = "Immagine-Image|*.png"

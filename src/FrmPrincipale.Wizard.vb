@@ -29,7 +29,7 @@ Partial Public Class FrmPrincipale
                 OFD.Filter = "Immagine-Image|*.bmp"
             ElseIf TipoFile = "*.jpg" Then
                 OFD.Filter = "Immagine-Image|*.jpg"
-            ElseIf TipoFile = "*.jepg" Then
+            ElseIf TipoFile = "*.jpeg" Then
                 OFD.Filter = "Immagine-Image|*.jpeg"
             ElseIf TipoFile = "*.png" Then
                 OFD.Filter = "Immagine-Image|*.png"
